@@ -1,0 +1,4 @@
+Partial Class FrmCAT
+    Inherits System.Windows.Forms.Form
+
+End Class

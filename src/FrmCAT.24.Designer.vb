@@ -1,0 +1,64 @@
+Partial Class FrmCAT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents Label210 As System.Windows.Forms.Label
+    Friend WithEvents HScrollBar46 As System.Windows.Forms.HScrollBar
+    Friend WithEvents Label211 As System.Windows.Forms.Label
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents Label191 As System.Windows.Forms.Label
+    Friend WithEvents Label212 As System.Windows.Forms.Label
+    Friend WithEvents Preset4 As System.Windows.Forms.Label
+    Friend WithEvents Preset3 As System.Windows.Forms.Label
+    Friend WithEvents Preset2 As System.Windows.Forms.Label
+    Friend WithEvents Preset1 As System.Windows.Forms.Label
+    Friend WithEvents Label137 As System.Windows.Forms.Label
+    Friend WithEvents ChkAutostart As System.Windows.Forms.CheckBox
+    Friend WithEvents Label215 As System.Windows.Forms.Label
+    Friend WithEvents Label214 As System.Windows.Forms.Label
+    Friend WithEvents Label213 As System.Windows.Forms.Label
+    Friend WithEvents Label217 As System.Windows.Forms.Label
+    Friend WithEvents Label216 As System.Windows.Forms.Label
+    Friend WithEvents TxtRPTsec As System.Windows.Forms.TextBox
+    Friend WithEvents CmbKeyer As System.Windows.Forms.ComboBox
+    Friend WithEvents ChkRPT As System.Windows.Forms.CheckBox
+    Friend WithEvents Timer6 As System.Windows.Forms.Timer
+    Friend WithEvents Label220 As System.Windows.Forms.Label
+    Friend WithEvents Label218 As System.Windows.Forms.Label
+    Friend WithEvents Label219 As System.Windows.Forms.Label
+    Friend WithEvents ChkPolling As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtPollingMS As System.Windows.Forms.TextBox
+    Friend WithEvents Label221 As System.Windows.Forms.Label
+    Friend WithEvents Button163 As System.Windows.Forms.Button
+    Friend WithEvents Button162 As System.Windows.Forms.Button
+    Friend WithEvents ChkFT8Band As System.Windows.Forms.CheckBox
+    Friend WithEvents Label224 As System.Windows.Forms.Label
+    Friend WithEvents Label223 As System.Windows.Forms.Label
+    Friend WithEvents HScrollBar47 As System.Windows.Forms.HScrollBar
+    Friend WithEvents Button165 As System.Windows.Forms.Button
+    Friend WithEvents Button164 As System.Windows.Forms.Button
+    Friend WithEvents Button166 As System.Windows.Forms.Button
+    Friend WithEvents Button167 As System.Windows.Forms.Button
+    Friend WithEvents Button168 As System.Windows.Forms.Button
+    Friend WithEvents Button169 As System.Windows.Forms.Button
+    Friend WithEvents Button171 As System.Windows.Forms.Button
+    Friend WithEvents Button170 As System.Windows.Forms.Button
+    Friend WithEvents Button173 As System.Windows.Forms.Button
+    Friend WithEvents VScrollBarRFB As System.Windows.Forms.VScrollBar
+    Friend WithEvents VScrollBarRFA As System.Windows.Forms.VScrollBar
+    Friend WithEvents LblSubSQ As System.Windows.Forms.Label
+    Friend WithEvents LblMainSQ As System.Windows.Forms.Label
+    Friend WithEvents Label231 As System.Windows.Forms.Label
+    Friend WithEvents Label232 As System.Windows.Forms.Label
+    Friend WithEvents VScrollBarSQB As System.Windows.Forms.VScrollBar
+    Friend WithEvents VScrollBarSQA As System.Windows.Forms.VScrollBar
+    Friend WithEvents LblSubRF As System.Windows.Forms.Label
+    Friend WithEvents LblMainRF As System.Windows.Forms.Label
+    Friend WithEvents Label226 As System.Windows.Forms.Label
+    Friend WithEvents Label225 As System.Windows.Forms.Label
+    Friend WithEvents LblBusy As System.Windows.Forms.Label
+    Friend WithEvents LblBusySub As System.Windows.Forms.Label
+    Friend WithEvents Label227 As System.Windows.Forms.Label
+    Friend WithEvents Label228 As System.Windows.Forms.Label
+
+End Class

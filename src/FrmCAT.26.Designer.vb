@@ -1,0 +1,57 @@
+Partial Class FrmCAT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label249 As Label
+    Friend WithEvents Label250 As Label
+    Friend WithEvents RadioButton10 As RadioButton
+    Friend WithEvents AppForumToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TabPage12 As TabPage
+    Friend WithEvents Label251 As Label
+    Friend WithEvents Button188 As Button
+    Friend WithEvents Button187 As Button
+    Friend WithEvents Button186 As Button
+    Friend WithEvents Button185 As Button
+    Friend WithEvents Button184 As Button
+    Friend WithEvents Button183 As Button
+    Friend WithEvents Button182 As Button
+    Friend WithEvents Button181 As Button
+    Friend WithEvents Button180 As Button
+    Friend WithEvents Button179 As Button
+    Friend WithEvents Button178 As Button
+    Friend WithEvents Button177 As Button
+    Friend WithEvents Label258 As Label
+    Friend WithEvents Label259 As Label
+    Friend WithEvents Label260 As Label
+    Friend WithEvents Label261 As Label
+    Friend WithEvents Label262 As Label
+    Friend WithEvents Label263 As Label
+    Friend WithEvents Label257 As Label
+    Friend WithEvents Label256 As Label
+    Friend WithEvents Label255 As Label
+    Friend WithEvents TextBox8 As TextBox
+    Friend WithEvents TextBox9 As TextBox
+    Friend WithEvents TextBox10 As TextBox
+    Friend WithEvents TextBox11 As TextBox
+    Friend WithEvents TextBox12 As TextBox
+    Friend WithEvents TextBox13 As TextBox
+    Friend WithEvents TextBox7 As TextBox
+    Friend WithEvents TextBox6 As TextBox
+    Friend WithEvents TextBox5 As TextBox
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents Button189 As Button
+    Friend WithEvents Label264 As Label
+    Friend WithEvents Button190 As Button
+    Friend WithEvents Button195 As Button
+    Friend WithEvents Button194 As Button
+    Friend WithEvents Button193 As Button
+    Friend WithEvents Button192 As Button
+    Friend WithEvents Button191 As Button
+    Friend WithEvents Button196 As Button
+    Friend WithEvents Label254 As Label
+    Friend WithEvents Label253 As Label
+    Friend WithEvents Label252 As Label
+    Friend WithEvents Label269 As Label
+    Friend WithEvents Label268 As Label
+End Class

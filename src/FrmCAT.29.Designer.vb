@@ -1,0 +1,55 @@
+Partial Class FrmCAT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtKeyF9 As Button
+    Friend WithEvents BtKeyF8 As Button
+    Friend WithEvents BtKeyF7 As Button
+    Friend WithEvents BtKeyF6 As Button
+    Friend WithEvents BtKeyF5 As Button
+    Friend WithEvents BtKeyF4 As Button
+    Friend WithEvents BtKeyF3 As Button
+    Friend WithEvents BtKeyF2 As Button
+    Friend WithEvents BtKeyF1 As Button
+    Friend WithEvents btnSave As Button
+    Friend WithEvents btnPlayTx As Button
+    Friend WithEvents btnPlay As Button
+    Friend WithEvents btnRec As Button
+    Friend WithEvents Label310 As Label
+    Friend WithEvents Label309 As Label
+    Friend WithEvents Label317 As Label
+    Friend WithEvents Label316 As Label
+    Friend WithEvents txtCatEnd As TextBox
+    Friend WithEvents txtCatStart As TextBox
+    Friend WithEvents BtnLoad As Button
+    Friend WithEvents ChkFH2 As CheckBox
+    Friend WithEvents ChkPlayKeyer As CheckBox
+    Friend WithEvents ChkRecPlaySave As CheckBox
+    Friend WithEvents ChkPlayTxMonitor As CheckBox
+    Friend WithEvents ChkCATTx As CheckBox
+    Friend WithEvents ToolTip2 As ToolTip
+    Friend WithEvents HScrVolTx As HScrollBar
+    Friend WithEvents HScrVolMonitor As HScrollBar
+    Friend WithEvents HScrVolInput As HScrollBar
+    Friend WithEvents LblVolInput As Label
+    Friend WithEvents LblVolTx As Label
+    Friend WithEvents LblVolMonitor As Label
+    Friend WithEvents Label320 As Label
+    Friend WithEvents Label319 As Label
+    Friend WithEvents Label318 As Label
+    Friend WithEvents ChkMonBeep As CheckBox
+    Friend WithEvents TxtBeepMs As NumericUpDown
+    Friend WithEvents TxtBeepHz As NumericUpDown
+    Friend WithEvents chkMp3 As CheckBox
+    Friend WithEvents NudRepeatF1 As NumericUpDown
+    Friend WithEvents NudRepeatF12 As NumericUpDown
+    Friend WithEvents NudRepeatF11 As NumericUpDown
+    Friend WithEvents NudRepeatF10 As NumericUpDown
+    Friend WithEvents NudRepeatF9 As NumericUpDown
+    Friend WithEvents NudRepeatF8 As NumericUpDown
+    Friend WithEvents NudRepeatF7 As NumericUpDown
+    Friend WithEvents NudRepeatF6 As NumericUpDown
+    Friend WithEvents NudRepeatF5 As NumericUpDown
+    Friend WithEvents NudRepeatF4 As NumericUpDown
+    Friend WithEvents NudRepeatF3 As NumericUpDown
+    Friend WithEvents NudRepeatF2 As NumericUpDown
+End Class
