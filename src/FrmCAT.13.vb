@@ -8,7 +8,6 @@ Partial Public Class FrmCAT
     Inherits System.Windows.Forms.Form
 
     Dim baseFormSize As Size
-    Dim isProportionalMode As Boolean = False
 
     Dim NumeroAntennaWifiUguale As Integer
     Dim NumeroAntennaUguale As Integer

@@ -1,7 +1,6 @@
 Partial Public Class FrmCAT
     Inherits System.Windows.Forms.Form
 
-    Public Xtimer As Integer
 
     ''' <summary>
     ''' Acts only when Trial is "0": it unticks the CAT checkbox and opens the register form with

@@ -20,6 +20,7 @@ Imports System.Object
 
 Partial Public Class FrmCAT
     Inherits System.Windows.Forms.Form
+    Public Xtimer As Integer
 
     Private ModeX As String
     Private ModeXB As String

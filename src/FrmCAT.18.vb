@@ -3,7 +3,6 @@ Imports System.Runtime.InteropServices 'DLL.
 Partial Public Class FrmCAT
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub Sleep Lib "kernel32" (ByVal milliseconds As Long)
 
     ''' <summary>
     ''' Each slider sends "&lt;menu&gt;&lt;value&gt;;" and then the bare menu command as a read-back

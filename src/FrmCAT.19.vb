@@ -2,7 +2,6 @@ Imports System.Threading
 Partial Public Class FrmCAT
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub Sleep Lib "kernel32" Alias "Sleep" (milliseconds As Long)
 
     Public Sub HScrollBar33_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar33.Scroll
 

@@ -13,7 +13,6 @@ Partial Public Class FrmCAT
 
     Dim IDspeed As Integer
 
-    Private Declare Sub Sleep Lib "kernel32" (ByVal milliseconds As Long)
 
     ''' <summary>
     ''' Each call advances the scope speed one step. IDspeed 0 to 3 sends the next step and

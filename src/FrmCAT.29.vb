@@ -5,7 +5,6 @@ Imports NAudio.Wave
 Partial Public Class FrmCAT
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal milliseconds As Long)
 
 #Region "DICHIARAZIONE VARIABILI"
 

@@ -11,7 +11,6 @@ Partial Public Class FrmCAT
 
     Private Const CatGapMs As Integer = 100
 
-    Private Declare Sub Sleep Lib "kernel32" (ByVal milliseconds As Long)
 
     Friend WithEvents LblS11 As Label
     Friend WithEvents LblS22 As Label

@@ -10,7 +10,6 @@ Partial Public Class FrmCAT
     Const TxTailMs As Integer = 150
     Private audioPlayerMon As WaveOutEvent
 
-    Private Declare Ansi Sub Sleep Lib "kernel32" (ByVal milliseconds As Long)
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
     <System.Diagnostics.DebuggerNonUserCode()>

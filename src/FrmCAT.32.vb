@@ -184,18 +184,3 @@ Partial Public Class FrmCAT
     End Sub
 
 End Class
-
-Public Class MyVerticalProgessBar
-    Inherits ProgressBar
-
-#Region "Overrides"
-    Protected Overrides ReadOnly Property CreateParams As CreateParams
-        Get
-            Dim cp As CreateParams = MyBase.CreateParams
-            ' &H4 is the Win32 PBS_VERTICAL style, so the bar fills from bottom to top.
-            cp.Style = cp.Style Or &H4
-            Return cp
-        End Get
-    End Property
-#End Region
-End Class

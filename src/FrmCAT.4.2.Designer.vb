@@ -1,15 +1,6 @@
 Partial Class FrmCAT
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label45 As Label
-    Friend WithEvents Button139 As Button
-    Friend WithEvents Button138 As Button
-    Friend WithEvents BtWidthA As Button
-    Friend WithEvents HScrollBar18 As HScrollBar
-    Friend WithEvents Button137 As Button
-    Friend WithEvents HScrollBar17 As HScrollBar
-    Friend WithEvents Button136 As Button
-    Friend WithEvents Button135 As Button
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart4()

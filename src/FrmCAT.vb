@@ -175,11 +175,42 @@ Partial Public Class FrmCAT
     Private TempCounter As Integer = 0    ' 0=idle, 1=step3(1.5s), 2=step1(0.8s), 3=step2(0.8s)
     Private Const AjusteX As Single = -10.5
 
+    ' Frequenza TX (9 cifre) e VFO in trasmissione per l'antenna WiFi
+    Private FrequenzaTXAwifi As String = ""
+    Private FrequenzaTXBwifi As String = ""
+    Private MAINSUBWiFi As Integer = 0
+    ' Cifre di FRxy; (ricezione MAIN/SUB)
+    Private VFOA As String = "0"
+    Private VFOB As String = "0"
+    Private sExtra As String = ""
+    ' Porte e velocita' scelte nelle combo
+    Private COMBaud1 As String
+    Private COMBaud2 As String
+    Private COMBaud3 As String
+    Private COMPort4 As String
+    Private COMportPTT As String
+    ' Lettori WAV per la riproduzione TX e monitor
+    Private audioReader As WaveFileReader
+    Private audioReaderMon As WaveFileReader
+    ' Colori originali del tasto F durante la riproduzione TX
+    Private txKeyOrigBack As Color
+    Private txKeyOrigFore As Color
+    ' Bande EQ e pEQ per le finestre EqTAB e pEqTAB
+    Public EQtab1FREQ, EQtab1LVL, EQtab1BWTH, EQtab2FREQ, EQtab2LVL, EQtab2BWTH, EQtab3FREQ, EQtab3LVL, EQtab3BWTH As Integer
+    Public pEQtab1FREQ, pEQtab1LVL, pEQtab1BWTH, pEQtab2FREQ, pEQtab2LVL, pEQtab2BWTH, pEQtab3FREQ, pEQtab3LVL, pEQtab3BWTH As Integer
+    ' Potenza, split e modi letti dalla radio, ripristinati da FrmTune dopo il TUNE
+    Public LastPower As String = ""
+    Public LastSplit As String = "0"
+    Public LastMainMode As String = ""
+    Public LastSubMode As String = ""
+
 #End Region
 
 #Region "API - Sleep e INI"
 
     Private Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal milliseconds As Long)
+
+    Private Declare Function Beep Lib "kernel32" (ByVal dwFreq As UInteger, ByVal dwDuration As UInteger) As Boolean
 
     ' Privato - usato solo da IniRead interno
     Private Declare Auto Function GetPrivateProfileString Lib "kernel32.dll" (

@@ -17,7 +17,6 @@ Partial Public Class FrmCAT
     ''' This blocks the calling thread. The wait loops pair it with DoEvents so the UI still
     ''' updates.
     ''' </summary>
-    Private Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal milliseconds As Long)  ':Delay management in the loop (SLEEP)
 
     ''''''''''''''''''''''''''''''''''''''''''''''''''''
     'CONTROL PTT

@@ -159,9 +159,9 @@ Partial Public Class FrmCAT
 
         EnCript() 'CREATE NEW KEY...
         DeCript() 'OPEN KEY
-        ' Trial becomes "1" only when MemoKey equals MemoKey3. Every other outcome leaves the
-        ' trial state.
-        If MemoKey = MemoKey3 Then 'controllla KEY
+        ' Trial becomes "1" only when a machine code was read and MemoKey equals MemoKey3. Every
+        ' other outcome leaves the trial state.
+        If MemoKey <> "" AndAlso MemoKey = MemoKey3 Then 'controllla KEY
             Trial = 1 'KEY OK
         End If
 

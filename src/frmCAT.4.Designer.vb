@@ -1,5 +1,14 @@
 Partial Class FrmCAT
     Inherits System.Windows.Forms.Form
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Button139 As Button
+    Friend WithEvents Button138 As Button
+    Friend WithEvents BtWidthA As Button
+    Friend WithEvents HScrollBar18 As HScrollBar
+    Friend WithEvents Button137 As Button
+    Friend WithEvents HScrollBar17 As HScrollBar
+    Friend WithEvents Button136 As Button
+    Friend WithEvents Button135 As Button
 
     'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
     'Può essere modificata in Progettazione Windows Form.  

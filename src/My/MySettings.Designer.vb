@@ -247,5 +247,309 @@ Namespace My
                 Me("SpacePTT") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property AudioKeyerInputRx() As String
+            Get
+                Return CType(Me("AudioKeyerInputRx"),String)
+            End Get
+            Set
+                Me("AudioKeyerInputRx") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property AudioKeyerMonitorOut() As String
+            Get
+                Return CType(Me("AudioKeyerMonitorOut"),String)
+            End Get
+            Set
+                Me("AudioKeyerMonitorOut") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property AudioKeyerTxOut() As String
+            Get
+                Return CType(Me("AudioKeyerTxOut"),String)
+            End Get
+            Set
+                Me("AudioKeyerTxOut") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+        Public Property AudioVolInput() As Integer
+            Get
+                Return CType(Me("AudioVolInput"),Integer)
+            End Get
+            Set
+                Me("AudioVolInput") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+        Public Property AudioVolMonitor() As Integer
+            Get
+                Return CType(Me("AudioVolMonitor"),Integer)
+            End Get
+            Set
+                Me("AudioVolMonitor") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+        Public Property AudioVolTx() As Integer
+            Get
+                Return CType(Me("AudioVolTx"),Integer)
+            End Get
+            Set
+                Me("AudioVolTx") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property ChkCATTx() As Boolean
+            Get
+                Return CType(Me("ChkCATTx"),Boolean)
+            End Get
+            Set
+                Me("ChkCATTx") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property ChkFH2() As Boolean
+            Get
+                Return CType(Me("ChkFH2"),Boolean)
+            End Get
+            Set
+                Me("ChkFH2") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property ChkMonBeep() As Boolean
+            Get
+                Return CType(Me("ChkMonBeep"),Boolean)
+            End Get
+            Set
+                Me("ChkMonBeep") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property ChkPlayKeyer() As Boolean
+            Get
+                Return CType(Me("ChkPlayKeyer"),Boolean)
+            End Get
+            Set
+                Me("ChkPlayKeyer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property ChkPlayTxMonitor() As Boolean
+            Get
+                Return CType(Me("ChkPlayTxMonitor"),Boolean)
+            End Get
+            Set
+                Me("ChkPlayTxMonitor") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property ChkRecPlaySave() As Boolean
+            Get
+                Return CType(Me("ChkRecPlaySave"),Boolean)
+            End Get
+            Set
+                Me("ChkRecPlaySave") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property chkMp3() As Boolean
+            Get
+                Return CType(Me("chkMp3"),Boolean)
+            End Get
+            Set
+                Me("chkMp3") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public Property FormScaleX() As Single
+            Get
+                Return CType(Me("FormScaleX"),Single)
+            End Get
+            Set
+                Me("FormScaleX") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public Property FormScaleY() As Single
+            Get
+                Return CType(Me("FormScaleY"),Single)
+            End Get
+            Set
+                Me("FormScaleY") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property RepeatF1F12() As String
+            Get
+                Return CType(Me("RepeatF1F12"),String)
+            End Get
+            Set
+                Me("RepeatF1F12") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property TuneFormLeft() As Integer
+            Get
+                Return CType(Me("TuneFormLeft"),Integer)
+            End Get
+            Set
+                Me("TuneFormLeft") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property TuneFormTop() As Integer
+            Get
+                Return CType(Me("TuneFormTop"),Integer)
+            End Get
+            Set
+                Me("TuneFormTop") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2500")>  _
+        Public Property TxtBeepHz() As Integer
+            Get
+                Return CType(Me("TxtBeepHz"),Integer)
+            End Get
+            Set
+                Me("TxtBeepHz") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("50")>  _
+        Public Property TxtBeepMs() As Integer
+            Get
+                Return CType(Me("TxtBeepMs"),Integer)
+            End Get
+            Set
+                Me("TxtBeepMs") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("000")>  _
+        Public Property TxtTunePower() As String
+            Get
+                Return CType(Me("TxtTunePower"),String)
+            End Get
+            Set
+                Me("TxtTunePower") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+        Public Property ZoomMode() As Boolean
+            Get
+                Return CType(Me("ZoomMode"),Boolean)
+            End Get
+            Set
+                Me("ZoomMode") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("PR00;PR10;")>  _
+        Public Property txtCatStart() As String
+            Get
+                Return CType(Me("txtCatStart"),String)
+            End Get
+            Set
+                Me("txtCatStart") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("PR01;PR11;")>  _
+        Public Property txtCatEnd() As String
+            Get
+                Return CType(Me("txtCatEnd"),String)
+            End Get
+            Set
+                Me("txtCatEnd") = value
+            End Set
+        End Property
     End Class
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.FTdx101CATsplitter.My.MySettings
+            Get
+                Return Global.FTdx101CATsplitter.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
