@@ -1,0 +1,141 @@
+Imports System.Reflection
+
+''' <summary>
+''' Starts the program the way a user does (My.Application with FrmCAT as main form) on its own UI
+''' thread, answers its message boxes and records their text, and runs code on the UI thread.
+''' </summary>
+Public Module Program
+    Public Form As FrmCAT
+    Public ReadOnly Messages As New List(Of String)
+    ' Button captions ("Yes", "No", "OK", "Cancel") to press on the next message boxes; empty = first button.
+    Public ReadOnly Answers As New Queue(Of String)
+    Private uiThread As Thread
+    Private ReadOnly BoxType As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
+
+    Public ReadOnly Property CfgDir As String
+        Get
+            Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "ftdx101cfg")
+        End Get
+    End Property
+
+    Public ReadOnly Property RepoDir As String
+        Get
+            Dim d = New DirectoryInfo(Path.GetDirectoryName(GetType(Program).Assembly.Location))
+            Do Until Directory.Exists(Path.Combine(d.FullName, "stubs"))
+                d = d.Parent
+            Loop
+            Return d.FullName
+        End Get
+    End Property
+
+    ''' <summary>Writes fileini.ini (and other files of the config folder), then starts the program and waits for Load to end.</summary>
+    Public Sub Start(Optional fileini As String = "", Optional files As Dictionary(Of String, String) = Nothing)
+        [Stop]()
+        If Directory.Exists(CfgDir) Then Directory.Delete(CfgDir, True)
+        Directory.CreateDirectory(CfgDir)
+        File.WriteAllText(Path.Combine(CfgDir, "fileini.ini"), fileini)
+        If files IsNot Nothing Then
+            For Each f In files
+                File.WriteAllText(Path.Combine(CfgDir, f.Key), f.Value)
+            Next
+        End If
+        SyncLock Messages
+            Messages.Clear()
+        End SyncLock
+        Form = Nothing
+        uiThread = New Thread(Sub()
+                                  Dim app As New Global.FTdx101CATsplitter.My.MyApplication()
+                                  AddHandler app.Startup, Sub() StartAnswering()
+                                  app.Run(New String() {})
+                              End Sub)
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        WaitFor(Function() Form IsNot Nothing AndAlso Not Form.isLoading AndAlso Form.IsHandleCreated, 90)
+    End Sub
+
+    Public Sub [Stop]()
+        If uiThread Is Nothing Then Return
+        If Form IsNot Nothing AndAlso Form.IsHandleCreated Then
+            Answers.Clear()
+            Answers.Enqueue("No")
+            Try
+                Form.BeginInvoke(Sub() Form.Close())
+            Catch
+            End Try
+        End If
+        uiThread.Join(30000)
+        uiThread = Nothing
+    End Sub
+
+    ' A timer on the UI thread ticks also inside modal loops: it answers each message box.
+    Private Sub StartAnswering()
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               If Form Is Nothing Then Form = TryCast(Application.OpenForms("FrmCAT"), FrmCAT)
+                               For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType() IsNot BoxType OrElse Not f.Visible Then Continue For
+                                   SyncLock Messages
+                                       Messages.Add(CStr(BoxType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                   End SyncLock
+                                   Dim buttons = CType(BoxType.GetField("buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), Button())
+                                   Dim want = If(Answers.Count > 0, Answers.Dequeue(), "")
+                                   Dim b = buttons.FirstOrDefault(Function(x) x IsNot Nothing AndAlso (want = "" OrElse x.Text.Replace("&", "") = want))
+                                   b.PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Runs code on the UI thread and returns its result.</summary>
+    Public Function UI(Of T)(f As Func(Of T)) As T
+        Return CType(Form.Invoke(f), T)
+    End Function
+
+    Public Sub UI(a As Action)
+        Form.Invoke(a)
+    End Sub
+
+    ''' <summary>Reads or writes a private member of FrmCAT, or calls a private method.</summary>
+    Public Function Field(name As String) As Object
+        Return UI(Function() GetType(FrmCAT).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Form))
+    End Function
+
+    Public Sub SetField(name As String, value As Object)
+        UI(Sub() GetType(FrmCAT).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(Form, value))
+    End Sub
+
+    Public Function CallPrivate(name As String, ParamArray args As Object()) As Object
+        Return UI(Function() GetType(FrmCAT).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Form, args))
+    End Function
+
+    Public Function Seen(text As String) As Boolean
+        SyncLock Messages
+            Return Messages.Any(Function(m) m IsNot Nothing AndAlso m.Contains(text))
+        End SyncLock
+    End Function
+
+    Public Sub ClearMessages()
+        SyncLock Messages
+            Messages.Clear()
+        End SyncLock
+    End Sub
+
+    ''' <summary>Waits until cond holds (checked on the UI thread when the form exists); fails after the timeout.</summary>
+    Public Sub WaitFor(cond As Func(Of Boolean), Optional seconds As Integer = 10)
+        Dim sw = Stopwatch.StartNew()
+        Do
+            Try
+                If cond() Then Return
+            Catch
+            End Try
+            Thread.Sleep(50)
+        Loop While sw.Elapsed.TotalSeconds < seconds
+        Throw New TimeoutException("condition not met in " & seconds & " s; messages: " & String.Join(" | ", Messages))
+    End Sub
+
+    ''' <summary>Lets the UI thread work for a while (timers, serial replies).</summary>
+    Public Sub Pause(ms As Integer)
+        Thread.Sleep(ms)
+    End Sub
+End Module
