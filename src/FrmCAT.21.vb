@@ -33,7 +33,7 @@ Partial Public Class FrmCAT
         If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then MsgBox("PLEASE OPEN CAT RADIO COM (Ref:HS44)") : Exit Sub
         ' Label202 text is converted to the scroll value. Non-numeric or out-of-range text raises
         ' an error that On Error Resume Next skips, leaving the value unchanged.
-        HScrollBar43.Value = Label202.Text
+        HScrollBar44.Value = Label202.Text
     End Sub
 
     Private Sub Label204_Click(sender As Object, e As EventArgs) Handles Label204.Click

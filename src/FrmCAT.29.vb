@@ -276,7 +276,7 @@ Partial Public Class FrmCAT
             End If
         Next
         If fTune Is Nothing Then
-            fTune = New FrmTune()
+            fTune = My.Forms.FrmTune
             fTune.frmCAT = Me     ' PASSIAMO IL RIFERIMENTO AL FORM PRINCIPALE
             fTune.Show()
         Else
@@ -361,16 +361,16 @@ Partial Public Class FrmCAT
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:NArrowSub)")
             Exit Sub
         End If
-        ' Same rule as the main button: red sends NA10, anything else NA11, then "NA0;".
+        ' Same rule as the main button: red sends NA10, anything else NA11, then "NA1;".
         If BtnNarrSub.ForeColor = Color.Red Then
             ' Reset NArrowSub (NA10)
             SafeWrite("NA10;")
-            SafeWrite("NA0;")
+            SafeWrite("NA1;")
             Exit Sub
         End If
         ' Set NArrowSub (NA11)
         SafeWrite("NA11;")
-        SafeWrite("NA0;")
+        SafeWrite("NA1;")
 
     End Sub
 

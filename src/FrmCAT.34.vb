@@ -720,4 +720,23 @@ Partial Public Class FrmCAT
         AddHandler RadioButton9.CheckedChanged, AddressOf RadioButton9_CheckedChanged
     End Sub
 
+    ' Mono's SerialPort never raises DataReceived: on Mono this thread raises it for SerialPort1
+    ' while the port holds unread bytes, as Windows does from its own thread.
+    Private serialPoll As Threading.Thread
+
+    Private Sub StartSerialPoll(sender As Object, e As EventArgs) Handles MyBase.HandleCreated
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse serialPoll IsNot Nothing Then Exit Sub
+        serialPoll = New Threading.Thread(
+            Sub()
+                Do Until IsDisposed
+                    Try
+                        If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
+                    Catch
+                    End Try
+                    Threading.Thread.Sleep(20)
+                Loop
+            End Sub) With {.IsBackground = True}
+        serialPoll.Start()
+    End Sub
+
 End Class

@@ -291,7 +291,7 @@ Partial Public Class FrmCAT
                 SafeWrite("SS08" + ";")
                 SafeWrite("SS10" + ";")
                 SafeWrite("SS11" + ";")
-                SafeWrite("SS22" + ";")
+                SafeWrite("SS12" + ";")
                 SafeWrite("SS13" + ";")
                 SafeWrite("SS14" + ";")
                 SafeWrite("SS15" + ";")

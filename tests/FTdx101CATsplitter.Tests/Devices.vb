@@ -5,10 +5,13 @@ Imports System.Diagnostics
 ''' as /dev/ttyUSBn so that SerialPort.GetPortNames lists them, and the stand-in radio on the CAT pair.
 ''' </summary>
 Public Module Devices
-    Public Const CatPort As String = "/dev/ttyUSB0"
-    Public Const Ext1Port As String = "/dev/ttyUSB1"
-    Public Const PttPort As String = "/dev/ttyUSB2"
-    Public ReadOnly StateFile As String = Path.Combine(Path.GetTempPath(), "radio-test.state")
+    ' TEST_TTY lets runs side by side use their own device names.
+    Private ReadOnly Prefix As String = If(Environment.GetEnvironmentVariable("TEST_TTY"), "/dev/ttyUSB")
+    Public ReadOnly CatPort As String = Prefix & "0"
+    Public ReadOnly Ext1Port As String = Prefix & "1"
+    Public ReadOnly PttPort As String = Prefix & "2"
+    Public ReadOnly RadioEnd As String = "/tmp/radio" & Prefix.Replace("/", "-")
+    Public ReadOnly StateFile As String = RadioEnd & ".state"
     Private ReadOnly started As New List(Of Process)
 
     ''' <summary>Makes a pair: the program opens programEnd, the test or the radio opens otherEnd.</summary>
@@ -20,14 +23,14 @@ Public Module Devices
 
     ''' <summary>Starts the stand-in radio (model ID as its ID reply) on the CAT pair, unless it runs.</summary>
     Public Sub StartRadio(Optional model As String = "0681")
-        Pair(CatPort, "/tmp/ttyCAT-test")
+        Pair(CatPort, RadioEnd)
         If started.Any(Function(p) p.StartInfo.Arguments.Contains("radio.exe") AndAlso p.StartInfo.Arguments.Contains(" " & model & " ") AndAlso Not p.HasExited) Then Return
         For Each p In started.Where(Function(x) x.StartInfo.Arguments.Contains("radio.exe") AndAlso Not x.HasExited).ToList()
             p.Kill()
             p.WaitForExit()
         Next
         If File.Exists(StateFile) Then File.Delete(StateFile)
-        Run("mono", Path.Combine(RepoDir, "stubs", "radio", "bin", "radio.exe") & " /tmp/ttyCAT-test " & model & " " & StateFile)
+        Run("mono", Path.Combine(RepoDir, "stubs", "radio", "bin", "radio.exe") & " " & RadioEnd & " " & model & " " & StateFile)
         Program.WaitFor(Function() File.Exists(StateFile), 20)
     End Sub
 

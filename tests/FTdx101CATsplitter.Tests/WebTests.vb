@@ -1,0 +1,90 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Net.Sockets
+
+' The update check (start-up and menu "Check for UPDATE") and the WiFi antenna switch, against the stand-in
+' web server of stubs/web (web.exe), started here and stopped in a Finally.
+<Collection("Program")>
+Public Class WebTests
+
+    ' Starts web.exe with args and waits until url answers.
+    Private Shared Function StartWeb(args As String, url As String) As Process
+        Dim psi As New ProcessStartInfo("mono", Path.Combine(RepoDir, "stubs", "web", "bin", "web.exe") & " " & args) With {.UseShellExecute = False}
+        psi.EnvironmentVariables.Remove("LD_PRELOAD")
+        Dim p = Process.Start(psi)
+        WaitFor(Function()
+                    Try
+                        Using c As New WebClient()
+                            c.DownloadString(url)
+                        End Using
+                    Catch ex As WebException When ex.Response IsNot Nothing
+                    End Try
+                    Return True
+                End Function, 20)
+        Return p
+    End Function
+
+    Private Shared Sub StopWeb(p As Process)
+        If p IsNot Nothing AndAlso Not p.HasExited Then
+            p.Kill()
+            p.WaitForExit()
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub UpdateCheckReportsANewerVersionAndAnUpToDateOne()
+        Const Url = "http://downloads.example/ftdx101cat/ver.htm"
+        Dim web As Process = Nothing
+        Try
+            ' At start (Form1_Shown) a newer version on the server is announced.
+            web = StartWeb("update 9.99 http://downloads.example:80/", Url)
+            Program.Start()
+            WaitFor(Function() Seen("The new version [v9.99] is now available!"), 20)
+            StopWeb(web)
+
+            ' From the menu, the version the program has (Versione v2.17) is up-to-date.
+            web = StartWeb("update 2.17 http://downloads.example:80/", Url)
+            ClearMessages()
+            UI(Sub() Form.UpdateToolStripMenuItem.PerformClick())
+            WaitFor(Function() Seen("Your current version is up-to-date."), 20)
+            Assert.True(Seen("Online version [v2.17]"))
+            Assert.False(Seen("is now available"))
+        Finally
+            StopWeb(web)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SwitchReadBackShowsTheAntennaSwitchedOnAndNoReplyWithoutSwitch()
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Dim web As Process = Nothing
+        Try
+            web = StartWeb("switch http://127.0.0.1:" & port & "/", "http://127.0.0.1:" & port & "/xml")
+            Devices.StartRadio()
+            Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
+            UI(Sub() Form.Button13.PerformClick())
+            WaitFor(Function() UI(Function() Form.LblDMP.Text) <> "DETECT RTX", 20)
+            WaitFor(Function() UI(Function() Form.LblQrgA.Text).Contains("14.074"), 10)
+            ' ANT tab settings: the switch's address, MAIN's frequency, antenna 3 on 20 m. In trial LOAD
+            ' (BtAntLoad) answers "TRIAL" and never sets WifiON; the issue lets the test set it.
+            UI(Sub()
+                   Form.TextBox14.Text = "127.0.0.1"
+                   Form.TextBox15.Text = port.ToString()
+                   Form.BtMain.Checked = True
+                   Form.CmbWiFiANT20.Text = "WiFi 3"
+                   Form.WifiON = 1
+                   Form.ChkAntWiFi.Checked = True
+               End Sub)
+            WaitFor(Function() UI(Function() Form.Label283.Text) = "WIFI ANTENNA: 3", 10)
+            Assert.Equal("WIFI ANT: 3", UI(Function() Form.LblDetectAntWifi.Text))
+
+            StopWeb(web)
+            WaitFor(Function() UI(Function() Form.Label283.Text) = "WIFI ANTENNA: ?? (no reply)", 10)
+        Finally
+            StopWeb(web)
+        End Try
+    End Sub
+End Class
