@@ -13,6 +13,7 @@ runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.
 export HOME=$(mktemp -d) MONO_IOMAP=all
 export PATH="$root/stubs/bin:$PATH"
 export LD_LIBRARY_PATH="$root/stubs/sound/out" LD_PRELOAD="$root/stubs/native/libkernel32.so:$root/stubs/native/libptymodem.so"
+export PTY_MODEM_LOG="$out/modem.log"   # DTR/RTS changes of the pseudo-terminals (PTT tests)
 set +e
 xvfb-run -a -s "-screen 0 1600x1000x24" mono --debug "$runner" "$out/FTdx101CATsplitter.Tests.dll" -noappdomain -parallel none -xml "$out/results.xml" "$@"
 rc=$?

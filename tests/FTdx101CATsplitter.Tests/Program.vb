@@ -20,7 +20,8 @@ Public Module Program
 
     Public ReadOnly Property RepoDir As String
         Get
-            Dim d = New DirectoryInfo(Path.GetDirectoryName(GetType(Program).Assembly.Location))
+            ' tests/run.sh runs the tests from the repository's folder.
+            Dim d = New DirectoryInfo(Environment.CurrentDirectory)
             Do Until Directory.Exists(Path.Combine(d.FullName, "stubs"))
                 d = d.Parent
             Loop
@@ -42,6 +43,7 @@ Public Module Program
         SyncLock Messages
             Messages.Clear()
         End SyncLock
+        Answers.Clear()
         Form = Nothing
         uiThread = New Thread(Sub()
                                   Dim app As New Global.FTdx101CATsplitter.My.MyApplication()
@@ -80,7 +82,7 @@ Public Module Program
                                    End SyncLock
                                    Dim buttons = CType(BoxType.GetField("buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), Button())
                                    Dim want = If(Answers.Count > 0, Answers.Dequeue(), "")
-                                   Dim b = buttons.FirstOrDefault(Function(x) x IsNot Nothing AndAlso (want = "" OrElse x.Text.Replace("&", "") = want))
+                                   Dim b = If(buttons.FirstOrDefault(Function(x) x IsNot Nothing AndAlso x.Text.Replace("&", "") = want), buttons.First(Function(x) x IsNot Nothing))
                                    b.PerformClick()
                                Next
                            End Sub

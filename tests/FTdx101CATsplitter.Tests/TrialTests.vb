@@ -10,6 +10,13 @@ Public Class TrialTests
         Return If(m.Success, m.Groups(1).Value, Nothing)
     End Function
 
+    ' Program.Stop leaves its "No" queued when closing asks nothing; the next start's first box would not find it.
+    Private Sub StartProgram(Optional fileini As String = "", Optional files As Dictionary(Of String, String) = Nothing)
+        Program.Stop()
+        Answers.Clear()
+        Program.Start(fileini, files)
+    End Sub
+
     Private Function OpenRegister() As FrmRegister
         Return UI(Function()
                       Form.RegisterToolStripMenuItem.PerformClick()
@@ -20,13 +27,14 @@ Public Class TrialTests
     <Fact>
     Public Sub WithoutASerialRunsInTrialAndTheRawCatSendAnswersTrial()
         Devices.StartRadio()
-        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
+        StartProgram("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
         Assert.True(Seen("STARTUP SERIAL Not FOUND - LIMITED TRIAL DEMO"))
         Assert.Contains("<LIMITED DEMO TRIAL>", UI(Function() Form.Text))
         UI(Sub() Form.Button13.PerformClick())
         WaitFor(Function() UI(Function() Form.LblDMP.Text) <> "DETECT RTX", 20)
         ClearMessages()
         UI(Sub()
+               Form.TabControl1.SelectedTab = Form.TabPage3
                Form.TxtCatTX.Text = "FA007012000;"
                Form.TxtCatTXtx.PerformClick()
            End Sub)
@@ -38,14 +46,14 @@ Public Class TrialTests
 
     <Fact>
     Public Sub RegisterFormCopiesTheCodeWritesWhatWasTypedAndRestartsInTrial()
-        Program.Start()
+        StartProgram()
         Dim reg = OpenRegister()
         UI(Sub() Clipboard.SetText("before"))
         UI(Sub() reg.Button3.PerformClick())
         Assert.True(Seen("YOUR PC PERSONAL CODE NUMBER is in memory"))
         Assert.Equal("[" & UI(Function() reg.TxtCode.Text) & "]", UI(Function() Clipboard.GetText()))
         ' A blank call writes nothing.
-        UI(Sub() reg.TxtSerial.Text = "1234567890ABCDEFGHIJ")
+        UI(Sub() reg.TxtSerial.Text = "12345678901234567890123456789012")
         UI(Sub() reg.BtRegister.PerformClick())
         Assert.True(Seen("PLEASE COMPLETE REGISTER FORM!"))
         Assert.Null(Ser("2"))
@@ -53,7 +61,7 @@ Public Class TrialTests
         ' a "mono" put first on PATH records it instead of starting a second test run.
         reg = OpenRegister()
         UI(Sub()
-               reg.TxtSerial.Text = " 1234567890ABCDEFGHIJ "
+               reg.TxtSerial.Text = " 12345678901234567890123456789012 "
                reg.TxtCall.Text = "IK0XYZ"
            End Sub)
         Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "restart-" & Process.GetCurrentProcess().Id)).FullName
@@ -65,22 +73,23 @@ Public Class TrialTests
         Try
             Form.BeginInvoke(New Action(Sub() reg.BtRegister.PerformClick()))
             WaitFor(Function() File.Exists(args), 20)
+            Assert.Equal(String.Join(" ", Environment.GetCommandLineArgs()), File.ReadAllText(args).Trim())
         Finally
             Environment.SetEnvironmentVariable("PATH", oldPath)
+            Directory.Delete(dir, True)
         End Try
         Assert.True(Seen("NOW I RESTART SOFTWARE!"))
-        Assert.Equal(String.Join(" ", Environment.GetCommandLineArgs()), File.ReadAllText(args).Trim())
-        Assert.Equal("1234567890ABCDEFGHIJ", Ser("2"))
+        Assert.Equal("12345678901234567890123456789012", Ser("2"))
         Assert.Equal("IK0XYZ", Ser("3"))
         ' The restart with what was written: the serial is found but matches no hardware ID.
-        Program.Start("", New Dictionary(Of String, String) From {{"ccct.ap", File.ReadAllText(Ccct)}})
+        StartProgram("", New Dictionary(Of String, String) From {{"ccct.ap", File.ReadAllText(Ccct)}})
         Assert.False(Seen("STARTUP SERIAL Not FOUND"))
         Assert.Contains("<LIMITED DEMO TRIAL>", UI(Function() Form.Text))
     End Sub
 
     <Fact>
     Public Sub TrialTimeoutCopiesTheCodeAndEndsTheProgramsProcessesByTaskkill()
-        Program.Start()
+        StartProgram()
         ' A second copy of the program, run as a user runs it (mono FTdx101CATsplitter.exe); this test
         ' runs inside mono xunit.console.exe, which taskkill /IM ftdx101* leaves alone.
         Dim other = Process.Start(New ProcessStartInfo("mono", """" & GetType(FrmCAT).Assembly.Location & """") With {.UseShellExecute = False})
@@ -91,8 +100,9 @@ Public Class TrialTests
             CallPrivate("Timer3_Tick", Form, EventArgs.Empty)
             Assert.True(Seen("TIMEOUT DEMO/TRIAL EXIT"))
             Assert.True(other.WaitForExit(10000))
-            Assert.True(UI(Function() Application.OpenForms("FrmRegister").Visible))
-            Assert.Equal("[" & UI(Function() Application.OpenForms("FrmRegister").Controls("TxtCode").Text) & "]", UI(Function() Clipboard.GetText()))
+            Dim reg = UI(Function() CType(Application.OpenForms("FrmRegister"), FrmRegister))
+            Assert.True(UI(Function() reg.Visible))
+            Assert.Equal("[" & UI(Function() reg.TxtCode.Text) & "]", UI(Function() Clipboard.GetText()))
             Assert.False(UI(Function() Form.Timer3.Enabled))
         Finally
             If Not other.HasExited Then other.Kill()
