@@ -13,10 +13,16 @@ Public Module Devices
     Public ReadOnly RadioEnd As String = "/tmp/radio" & Prefix.Replace("/", "-")
     Public ReadOnly StateFile As String = RadioEnd & ".state"
     Private ReadOnly started As New List(Of Process)
+    Private ReadOnly pairs As New List(Of String)
 
     ''' <summary>Makes a pair: the program opens programEnd, the test or the radio opens otherEnd.</summary>
     Public Sub Pair(programEnd As String, otherEnd As String)
-        If File.Exists(otherEnd) Then Return
+        If pairs.Contains(otherEnd) Then Return
+        ' Links left by a run that was killed point at ended pseudo-terminals.
+        File.Delete(programEnd)
+        File.Delete(otherEnd)
+        pairs.Add(otherEnd)
+        pairs.Add(programEnd)
         Run("socat", "pty,raw,echo=0,link=" & programEnd & " pty,raw,echo=0,link=" & otherEnd)
         Program.WaitFor(Function() File.Exists(programEnd) AndAlso File.Exists(otherEnd), 10)
     End Sub
@@ -63,6 +69,10 @@ Public Module Devices
             End Try
         Next
         started.Clear()
+        For Each l In pairs
+            File.Delete(l)
+        Next
+        pairs.Clear()
     End Sub
 End Module
 

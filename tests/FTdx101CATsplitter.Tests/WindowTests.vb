@@ -3,23 +3,33 @@ Imports System.Drawing
 ''' <summary>The windows the main form opens: the external macro window and the EQ chart.</summary>
 <Collection("Program")>
 Public Class WindowTests
+    Private Shared onForm As FrmCAT
 
-    ' Starts the program on the stand-in radio and presses ON until the model is detected.
+    ' The program on the stand-in radio, ON pressed and the model detected; kept for the next test.
     Private Shared Sub StartOn()
+        If onForm IsNot Nothing AndAlso Program.Form Is onForm AndAlso UI(Function() Form.Button13.Text) = "ON" Then Return
         Devices.StartRadio()
-        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=9600" & vbCrLf,
+        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf,
                       New Dictionary(Of String, String) From {{"Macro.ini", "[Macro]" & vbCrLf & "Macro1=fa007100000" & vbCrLf & "TITLE1=40M" & vbCrLf}})
         UI(Sub() Form.Button13.PerformClick())
         WaitFor(Function() UI(Function() Form.LblDMP.Text) <> "DETECT RTX", 20)
+        onForm = Form
     End Sub
 
+    ' A user brings a tab to the front before clicking its buttons (PerformClick needs a visible button).
+    Private Shared Sub ShowTab(page As TabPage)
+        UI(Sub() CType(page.Parent, TabControl).SelectedTab = page)
+    End Sub
+
+    ' The named window of the running program (under Mono, OpenForms also lists those of a program closed before).
     Private Shared Function OpenForm(name As String) As Form
-        Return UI(Function() Application.OpenForms(name))
+        Return UI(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = name AndAlso Not f.InvokeRequired))
     End Function
 
     <Fact>
     Public Sub MacroWindowButtonSendsThatMacro()
         StartOn()
+        ShowTab(Form.TabPage12)
         UI(Sub() Form.Button189.PerformClick())
         Dim w = OpenForm("FrmMacro")
         Dim first = UI(Function() w.Controls.OfType(Of Button)().First(Function(b) CInt(b.Tag) = 0))
@@ -34,6 +44,9 @@ Public Class WindowTests
     <Fact>
     Public Sub EqChartFollowsTheBandSliders()
         StartOn()
+        ShowTab(Form.TabPage9)
+        Pause(1500)
+        ' Opens the chart with EQ CHART, draws it, and closes it with a second press.
         Dim chart = Function() As Bitmap
                         UI(Sub() Form.BtEQtab.PerformClick())
                         Dim w = OpenForm("EqTAB")
@@ -43,12 +56,17 @@ Public Class WindowTests
                         Return bmp
                     End Function
         Dim before = chart()
-        UI(Sub()
-               For Each s In {Form.HScrollBar24, Form.HScrollBar25, Form.HScrollBar26}
-                   s.Value = If(s.Value = s.Maximum, s.Minimum, s.Value + 1)
-               Next
-               Form.HScrollBar24_Scroll(Form.HScrollBar24, New ScrollEventArgs(ScrollEventType.EndScroll, Form.HScrollBar24.Value))
-           End Sub)
+        ' EQ1 frequency, level and width each one step on, as a user drags them.
+        Dim drag = Sub(s As HScrollBar, scrolled As ScrollEventHandler)
+                       UI(Sub()
+                              s.Value = If(s.Value = s.Maximum, s.Minimum, s.Value + 1)
+                              scrolled(s, New ScrollEventArgs(ScrollEventType.EndScroll, s.Value))
+                          End Sub)
+                   End Sub
+        drag(Form.HScrollBar24, AddressOf Form.HScrollBar24_Scroll)
+        drag(Form.HScrollBar25, AddressOf Form.HScrollBar25_Scroll)
+        drag(Form.HScrollBar26, AddressOf Form.HScrollBar26_Scroll)
+        Pause(1000)
         Dim after = chart()
         Assert.Null(OpenForm("EqTAB"))
         Dim differ = False
