@@ -6,13 +6,17 @@ Imports System.Reflection
 <Collection("Program")>
 Public Class MonitorTests
 
-    ' Starts the program on the stand-in radio, presses ON and waits until the model is detected.
-    Private Shared Sub StartConnected()
+    ' Starts the program on the stand-in radio, in the MON tab.
+    Private Shared Sub StartOnRadio()
         Devices.StartRadio()
         Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
+        UI(Sub() Form.TabControl1.SelectedTab = Form.TabPage10)
+    End Sub
+
+    ' Presses ON and waits until the model is detected.
+    Private Shared Sub Connect()
         UI(Sub() Form.Button13.PerformClick())
         WaitFor(Function() UI(Function() Form.LblDMP.Text <> "DETECT RTX" AndAlso Form.LblDMP.Text <> "PSE WAIT"), 30)
-        UI(Sub() Form.TabControl1.SelectedTab = Form.TabPage10)
     End Sub
 
     ' What the player shows now.
@@ -46,7 +50,11 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub StartShowsTheDeviceAndAHotSpotClickSendsItsCommand()
-        StartConnected()
+        StartOnRadio()
+        UI(Sub() Form.ButtonStart.PerformClick())
+        Assert.True(Seen("PLEASE OPEN CAT RADIO COM (Ref:Monitor ON)"))
+        Assert.Equal("START", UI(Function() Form.ButtonStart.Text))
+        Connect()
         Assert.Equal("FTDX101D", UI(Function() Form.IDrtx))
         Assert.Equal("Stand-in capture device", UI(Function() Form.ComboBoxSources.Text))
         UI(Sub() Form.ButtonStart.PerformClick())
@@ -56,15 +64,17 @@ Public Class MonitorTests
         Dim first = Shot(player)
         Pause(500)
         Assert.True(Differs(first, Shot(player)), "the picture moves")
-        Assert.Equal(0, DarkInBand(first))
+        Assert.Equal(0, DarkInBand(first))     ' no text overlay here (frmMonitor has one)
 
-        ' ATT hot-spot of the FTDX101 screen (51,107 48x26): with "ATT A" shown the next step RA01 is sent.
-        Assert.Equal("0", Devices.RadioState("RA0"))
+        ' ATT hot-spot of the FTDX101 screen (51,107 48x26): the command for the step after the one shown.
+        Dim steps = {"ATT A", "-6db A", "-12db A", "-18db A"}
+        Dim att = CInt(Devices.RadioState("RA0"))
+        WaitFor(Function() UI(Function() Form.Button73.Text) = steps(att))
         UI(Sub()
                Cursor.Position = player.PointToScreen(New Point(70, 118))
                GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(player, {EventArgs.Empty})
            End Sub)
-        WaitFor(Function() Devices.RadioState("RA0") = "1", 5)
+        WaitFor(Function() Devices.RadioState("RA0") = CStr((att + 1) Mod 4), 5)
 
         UI(Sub() Form.ButtonStart.PerformClick())
         Assert.Equal("START", UI(Function() Form.ButtonStart.Text))
@@ -72,7 +82,8 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub ExtOpensFrmMonitorWithTheChosenModeAndItsOverlay()
-        StartConnected()
+        StartOnRadio()
+        Connect()
         UI(Sub()
                Form.ComboBoxModes.SelectedIndex = 1
                Form.TextBox1.Text = "HDMI 2"

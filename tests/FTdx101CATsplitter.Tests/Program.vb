@@ -20,8 +20,8 @@ Public Module Program
 
     Public ReadOnly Property RepoDir As String
         Get
-            ' tests/run.sh runs the tests from the repository's folder.
-            Dim d = New DirectoryInfo(Environment.CurrentDirectory)
+            ' tests/run.sh starts the runner in the repository's folder (the runner then moves to the tests' folder).
+            Dim d = New DirectoryInfo(Environment.GetEnvironmentVariable("PWD"))
             Do Until Directory.Exists(Path.Combine(d.FullName, "stubs"))
                 d = d.Parent
             Loop
