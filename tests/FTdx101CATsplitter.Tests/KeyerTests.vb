@@ -3,6 +3,7 @@ Imports NAudio.Wave
 ''' <summary>The KEY tab's PC voice keyer (J17) on the stand-in sound devices and the stand-in radio.</summary>
 <Collection("Program")>
 Public Class KeyerTests
+    Implements IDisposable
     ' What each stand-in playback device played, one WAV per opening (read by the native stand-in at open).
     Private ReadOnly OutDir As String = Path.Combine(Path.GetTempPath(), "keyer-out-" & Process.GetCurrentProcess().Id)
     Private ReadOnly KeyerDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "ftdxCATkeyer")
@@ -14,10 +15,23 @@ Public Class KeyerTests
         If Directory.Exists(OutDir) Then Directory.Delete(OutDir, True)
         Directory.CreateDirectory(OutDir)
         Devices.StartRadio()
-        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
+        StartOnKeyTab("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
         UI(Sub() Form.Button13.PerformClick())
         WaitFor(Function() UI(Function() Form.LblDMP.Text) <> "DETECT RTX", 20)
         UI(Sub() Form.CmbPortPTT.SelectedItem = "CAT>MX1")
+        UI(Sub() Form.cmbTxOut.SelectedItem = "Stand-in TX Line Out")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("STANDIN_SOUND_OUT_DIR", Nothing)
+        If Directory.Exists(OutDir) Then Directory.Delete(OutDir, True)
+    End Sub
+
+    ' Starts the program and shows the KEY tab, as a user does before pressing its buttons.
+    Private Sub StartOnKeyTab(fileini As String)
+        Program.Start(fileini)
+        UI(Sub() CType(Form.TabPage13.Parent, TabControl).SelectedTab = Form.TabPage13)
+    End Sub)
     End Sub
 
     ' Presses REC, waits, presses STOP; returns the seconds between the two presses.
@@ -40,17 +54,16 @@ Public Class KeyerTests
         Return New WaveFileReader(New MemoryStream(File.ReadAllBytes(tx.Last())))
     End Function
 
-    ' Zero crossings of the left channel per second / 2 = the tone's frequency.
+    ' The left channel's zero crossings per second / 2, from its first to its last loud sample.
     Private Shared Function ToneHz(r As WaveFileReader) As Double
         Dim pcm(CInt(r.Length) - 1) As Byte
+        r.Position = 0
         r.Read(pcm, 0, pcm.Length)
-        Dim crossings = 0, sounding = 0
-        For i = 4 To pcm.Length - 4 Step 4
-            Dim a = BitConverter.ToInt16(pcm, i - 4), b = BitConverter.ToInt16(pcm, i)
-            If Math.Abs(b) > 4000 Then sounding += 1
-            If (a < 0) <> (b < 0) Then crossings += 1
-        Next
-        Return If(sounding = 0, 0, crossings / 2 / (sounding / r.WaveFormat.SampleRate))
+        Dim s = Enumerable.Range(0, pcm.Length \ 4).Select(Function(i) BitConverter.ToInt16(pcm, i * 4)).ToArray()
+        Dim first = Array.FindIndex(s, Function(v) Math.Abs(CInt(v)) > 8000), last = Array.FindLastIndex(s, Function(v) Math.Abs(CInt(v)) > 8000)
+        If last <= first Then Return 0
+        Dim crossings = Enumerable.Range(first + 1, last - first).Count(Function(i) (s(i - 1) < 0) <> (s(i) < 0))
+        Return crossings / 2 / ((last - first) / r.WaveFormat.SampleRate)
     End Function
 
     <Fact>
@@ -59,9 +72,10 @@ Public Class KeyerTests
         Dim seconds = Record(1500)
         Assert.Equal("F1 REC", UI(Function() Form.btnRec.Text))
         Dim recorded = CType(Field("recordedBytes"), Byte())
+        Assert.True(recorded IsNot Nothing, "no recording; messages: " & String.Join(" | ", Messages))
         Dim rec As New WaveFileReader(New MemoryStream(recorded))
         Assert.Equal(New WaveFormat(48000, 16, 2), rec.WaveFormat)
-        Assert.InRange(rec.TotalTime.TotalSeconds, seconds - 0.4, seconds + 0.05)
+        Assert.InRange(rec.TotalTime.TotalSeconds, seconds - 0.3, seconds + 0.05)
 
         Dim tx = PlayedOnTx(Sub() Form.btnPlayTx.PerformClick())
         Assert.Equal("F3 PLAY TX", UI(Function() Form.btnPlayTx.Text))
@@ -104,7 +118,7 @@ Public Class KeyerTests
 
     <Fact>
     Public Sub RecWithoutAnInputDeviceAsksForOne()
-        Program.Start()
+        StartOnKeyTab("")
         UI(Sub() Form.cmbInputRx.Items.Clear())
         UI(Sub() Form.btnRec.PerformClick())
         Assert.True(Seen("Select an INPUT audio device first!"))

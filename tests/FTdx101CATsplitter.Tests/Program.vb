@@ -72,6 +72,11 @@ Public Module Program
 
     ' A timer on the UI thread ticks also inside modal loops: it answers each message box.
     Private Sub StartAnswering()
+        ' Mono posts every WindowsFormsSynchronizationContext callback (Await, NAudio's events) through one
+        ' static control made on the first UI thread of the process: each start needs one on its own UI thread.
+        Dim c As New Control()
+        c.CreateControl()
+        GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, c)
         Dim t As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                If Form Is Nothing Then Form = TryCast(Application.OpenForms("FrmCAT"), FrmCAT)
