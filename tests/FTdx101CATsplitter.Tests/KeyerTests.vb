@@ -31,7 +31,6 @@ Public Class KeyerTests
     Private Sub StartOnKeyTab(fileini As String)
         Program.Start(fileini)
         UI(Sub() CType(Form.TabPage13.Parent, TabControl).SelectedTab = Form.TabPage13)
-    End Sub)
     End Sub
 
     ' Presses REC, waits, presses STOP; returns the seconds between the two presses.
