@@ -30,7 +30,9 @@ Partial Public Class FrmCAT
         If s.Length = 0 Then Exit Sub
 
         Dim isMenu As Boolean = s.StartsWith("EX")
-        Dim menuDump As Boolean = Not Button3.Enabled          ' Button3_Click keeps it disabled while it reads the menu
+        ' Button3_Click keeps Button3 disabled while it reads the menu. Mono also disables the form (and so reads
+        ' Button3 as disabled) while any message box is open: that is not a dump.
+        Dim menuDump As Boolean = Enabled AndAlso Not Button3.Enabled
 
         ' CAT monitor (CMD tab): every reply with "ALL CAT", else only the command typed in TxtCAT.
         If TabPage3.Visible AndAlso Not (menuDump AndAlso isMenu) Then

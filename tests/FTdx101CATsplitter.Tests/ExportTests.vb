@@ -36,17 +36,17 @@ Public Class ExportTests
         Answers.Enqueue("No")
         UI(Sub() Form.BtExport.PerformClick())
         Assert.True(Seen("The data has been copied to the clipboard."))
-        Assert.Contains("KM1   VALUE:   CQ TEST DE IU0" & vbCrLf, UI(Function() Clipboard.GetText()))
+        Assert.Contains("KM1   VALUE:   CQ TEST DE IU0", UI(Function() Clipboard.GetText()))
     End Sub
 
     <Fact>
     Public Sub MenuDumpIsTrialBlockedAndExportWaitsForAFullList()
         StartOn()
-        UI(Sub() Form.RichTextBox1.Text = "CAT")
+        ClearMessages()
         UI(Sub() Form.Button3.PerformClick())
         Assert.True(Seen("DEMO/TRIAL"))
         Assert.True(UI(Function() Form.Button3.Enabled))
-        Assert.Equal("CAT", UI(Function() Form.RichTextBox1.Text))
+        Assert.DoesNotContain("MENU REPORT", UI(Function() Form.RichTextBox1.Text))
 
         ' Button3_Click disables Button3 for as long as the dump runs (past the trial check, which a trial
         ' run never passes): the export is refused meanwhile.

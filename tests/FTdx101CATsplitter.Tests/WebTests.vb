@@ -6,51 +6,48 @@ Imports System.Net.Sockets
 ' web server of stubs/web (web.exe), started here and stopped in a Finally.
 <Collection("Program")>
 Public Class WebTests
+    Private Shared web As Process
 
-    ' Starts web.exe with args and waits until url answers.
-    Private Shared Function StartWeb(args As String, url As String) As Process
+    ' Starts web.exe with args and waits until url answers with reply. Port 80 may be held for a while by a
+    ' test run beside this one: web.exe then ends ("Address already in use") and is started again.
+    Private Shared Sub StartWeb(args As String, url As String, reply As String)
         Dim psi As New ProcessStartInfo("mono", Path.Combine(RepoDir, "stubs", "web", "bin", "web.exe") & " " & args) With {.UseShellExecute = False}
         psi.EnvironmentVariables.Remove("LD_PRELOAD")
-        Dim p = Process.Start(psi)
+        web = Process.Start(psi)
         WaitFor(Function()
-                    Try
-                        Using c As New WebClient()
-                            c.DownloadString(url)
-                        End Using
-                    Catch ex As WebException When ex.Response IsNot Nothing
-                    End Try
-                    Return True
-                End Function, 20)
-        Return p
-    End Function
+                    If web.HasExited Then web = Process.Start(psi)
+                    Using c As New WebClient()
+                        Return c.DownloadString(url).Contains(reply) AndAlso Not web.HasExited
+                    End Using
+                End Function, 60)
+    End Sub
 
-    Private Shared Sub StopWeb(p As Process)
-        If p IsNot Nothing AndAlso Not p.HasExited Then
-            p.Kill()
-            p.WaitForExit()
+    Private Shared Sub StopWeb()
+        If web IsNot Nothing AndAlso Not web.HasExited Then
+            web.Kill()
+            web.WaitForExit()
         End If
     End Sub
 
     <Fact>
     Public Sub UpdateCheckReportsANewerVersionAndAnUpToDateOne()
         Const Url = "http://downloads.example/ftdx101cat/ver.htm"
-        Dim web As Process = Nothing
         Try
             ' At start (Form1_Shown) a newer version on the server is announced.
-            web = StartWeb("update 9.99 http://downloads.example:80/", Url)
+            StartWeb("update 9.99 http://downloads.example:80/", Url, "V9.99")
             Program.Start()
             WaitFor(Function() Seen("The new version [v9.99] is now available!"), 20)
-            StopWeb(web)
+            StopWeb()
 
             ' From the menu, the version the program has (Versione v2.17) is up-to-date.
-            web = StartWeb("update 2.17 http://downloads.example:80/", Url)
+            StartWeb("update 2.17 http://downloads.example:80/", Url, "V2.17")
             ClearMessages()
             UI(Sub() Form.UpdateToolStripMenuItem.PerformClick())
             WaitFor(Function() Seen("Your current version is up-to-date."), 20)
             Assert.True(Seen("Online version [v2.17]"))
             Assert.False(Seen("is now available"))
         Finally
-            StopWeb(web)
+            StopWeb()
         End Try
     End Sub
 
@@ -60,9 +57,8 @@ Public Class WebTests
         l.Start()
         Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
         l.Stop()
-        Dim web As Process = Nothing
         Try
-            web = StartWeb("switch http://127.0.0.1:" & port & "/", "http://127.0.0.1:" & port & "/xml")
+            StartWeb("switch http://127.0.0.1:" & port & "/", "http://127.0.0.1:" & port & "/xml", "<response>Off</response>")
             Devices.StartRadio()
             Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
             UI(Sub() Form.Button13.PerformClick())
@@ -81,10 +77,10 @@ Public Class WebTests
             WaitFor(Function() UI(Function() Form.Label283.Text) = "WIFI ANTENNA: 3", 10)
             Assert.Equal("WIFI ANT: 3", UI(Function() Form.LblDetectAntWifi.Text))
 
-            StopWeb(web)
+            StopWeb()
             WaitFor(Function() UI(Function() Form.Label283.Text) = "WIFI ANTENNA: ?? (no reply)", 10)
         Finally
-            StopWeb(web)
+            StopWeb()
         End Try
     End Sub
 End Class
