@@ -141,8 +141,9 @@ Partial Public Class FrmCAT
         Try
             Dim portName As String = CmbPortPTT.Text.Trim()
             ' Any selection that is neither a CAT entry nor a COM port name ends here without a
-            ' message.
-            If Not portName.StartsWith("COM", StringComparison.OrdinalIgnoreCase) Then Exit Sub
+            ' message. Outside Windows the port names are device paths (/dev/ttyUSB0), as listed.
+            If Not portName.StartsWith("COM", StringComparison.OrdinalIgnoreCase) AndAlso
+                Array.IndexOf(SerialPort.GetPortNames(), portName) < 0 Then Exit Sub
 
             If Not RadioButtonRtsPTT.Checked AndAlso Not RadioButtonDtrPTT.Checked Then
                 MsgBox("Please select the signal in use: RTS or DTR.", MsgBoxStyle.Exclamation, "PTT Configuration")

@@ -170,7 +170,7 @@ Module Radio
         Dim key = FindKey(cmd)
         If key Is Nothing Then
             reply = "?;"
-        ElseIf Action(key) Then
+        ElseIf Action(key) OrElse (key = "BS" AndAlso BandKey(cmd.Substring(2))) Then
             WriteState()
         ElseIf cmd.Length = key.Length Then
             reply = Query(key)
@@ -198,6 +198,16 @@ Module Radio
             Case "ZI"
             Case Else : Return False
         End Select
+        Return True
+    End Function
+
+    ' BSnn band key: the VFO that VS selects (MAIN FA, SUB FB) goes to the band's usual frequency
+    ' (nn 00-10: 1.8 to 50 MHz, 11 general coverage, 14-16 the FT991's 144 MHz, 430 MHz and air bands).
+    Private Function BandKey(band As String) As Boolean
+        Dim i = Array.IndexOf("00 01 02 03 04 05 06 07 08 09 10 11 14 15 16".Split(" "c), band)
+        If i < 0 Then Return False
+        Dim f = "001840000 003573000 005357000 007074000 010136000 014074000 018100000 021074000 024915000 028074000 050313000 009500000 144174000 432174000 118000000".Split(" "c)
+        State(If(State("VS") = "1", "FB", "FA")) = f(i)
         Return True
     End Function
 
