@@ -10,6 +10,7 @@ Public Module Program
     ' Button captions ("Yes", "No", "OK", "Cancel") to press on the next message boxes; empty = first button.
     Public ReadOnly Answers As New Queue(Of String)
     Private uiThread As Thread
+    Private uiControl As Control
     Private ReadOnly BoxType As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
 
     Public ReadOnly Property CfgDir As String
@@ -66,7 +67,11 @@ Public Module Program
             Catch
             End Try
         End If
-        uiThread.Join(30000)
+        ' Under Mono the message loop outlives the main form while other windows (FrmRegister) are open; a UI
+        ' thread left running would read the X events of the next start's windows.
+        WaitFor(Function() Form Is Nothing OrElse Form.IsDisposed, 20)
+        uiControl.BeginInvoke(Sub() Application.ExitThread())
+        uiThread.Join(20000)
         uiThread = Nothing
     End Sub
 
@@ -74,9 +79,9 @@ Public Module Program
     Private Sub StartAnswering()
         ' Mono posts every WindowsFormsSynchronizationContext callback (Await, NAudio's events) through one
         ' static control made on the first UI thread of the process: each start needs one on its own UI thread.
-        Dim c As New Control()
-        c.CreateControl()
-        GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, c)
+        uiControl = New Control()
+        uiControl.CreateControl()
+        GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, uiControl)
         Dim t As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                If Form Is Nothing Then Form = TryCast(Application.OpenForms("FrmCAT"), FrmCAT)
