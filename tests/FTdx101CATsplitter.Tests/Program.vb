@@ -69,7 +69,10 @@ Public Module Program
         End If
         ' Under Mono the message loop outlives the main form while other windows (FrmRegister) are open; a UI
         ' thread left running would read the X events of the next start's windows.
-        WaitFor(Function() Form Is Nothing OrElse Form.IsDisposed, 20)
+        Dim sw = Stopwatch.StartNew()
+        Do Until Form Is Nothing OrElse Form.IsDisposed OrElse sw.Elapsed.TotalSeconds > 20
+            Thread.Sleep(50)
+        Loop
         uiControl.BeginInvoke(Sub() Application.ExitThread())
         uiThread.Join(20000)
         uiThread = Nothing
@@ -97,6 +100,12 @@ Public Module Program
                                Next
                            End Sub
         t.Start()
+    End Sub
+
+    ''' <summary>Presses ON (Button13) and waits until the radio's model is detected.</summary>
+    Public Sub Connect()
+        UI(Sub() Form.Button13.PerformClick())
+        WaitFor(Function() UI(Function() Form.LblDMP.Text <> "DETECT RTX" AndAlso Form.LblDMP.Text <> "PSE WAIT"), 30)
     End Sub
 
     ''' <summary>Runs code on the UI thread and returns its result.</summary>
