@@ -20,8 +20,8 @@ Public Class CatTests
         Devices.Pair(Devices.Ext1Port, Ext1End)
         Devices.Pair(Devices.PttPort, PttEnd)
         Program.Start(Ini())
-        UI(Sub() Form.Button13.PerformClick())
-        WaitFor(Function() UI(Function() Form.LblDMP.Text) = "FTDX101D", 20)
+        Program.Connect()
+        Assert.Equal("FTDX101D", UI(Function() Form.LblDMP.Text))
         onForm = Form
     End Sub
 

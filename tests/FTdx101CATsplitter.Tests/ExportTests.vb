@@ -9,8 +9,7 @@ Public Class ExportTests
     Private Shared Sub StartOn()
         Devices.StartRadio()
         Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
-        UI(Sub() Form.Button13.PerformClick())
-        WaitFor(Function() UI(Function() Form.LblDMP.Text) <> "DETECT RTX", 20)
+        Program.Connect()
         UI(Sub() Form.TabControl1.SelectedTab = Form.TabPage3)
     End Sub
 

@@ -16,8 +16,7 @@ Public Class KeyerTests
         Directory.CreateDirectory(OutDir)
         Devices.StartRadio()
         StartOnKeyTab("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
-        UI(Sub() Form.Button13.PerformClick())
-        WaitFor(Function() UI(Function() Form.LblDMP.Text) <> "DETECT RTX", 20)
+        Program.Connect()
         UI(Sub() Form.CmbPortPTT.SelectedItem = "CAT>MX1")
         UI(Sub() Form.cmbTxOut.SelectedItem = "Stand-in TX Line Out")
     End Sub

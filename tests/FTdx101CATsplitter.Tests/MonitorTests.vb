@@ -13,12 +13,6 @@ Public Class MonitorTests
         UI(Sub() Form.TabControl1.SelectedTab = Form.TabPage10)
     End Sub
 
-    ' Presses ON and waits until the model is detected.
-    Private Shared Sub Connect()
-        UI(Sub() Form.Button13.PerformClick())
-        WaitFor(Function() UI(Function() Form.LblDMP.Text <> "DETECT RTX" AndAlso Form.LblDMP.Text <> "PSE WAIT"), 30)
-    End Sub
-
     ' What the player shows now.
     Private Shared Function Shot(player As Control) As Bitmap
         Return UI(Function()
@@ -54,7 +48,7 @@ Public Class MonitorTests
         UI(Sub() Form.ButtonStart.PerformClick())
         Assert.True(Seen("PLEASE OPEN CAT RADIO COM (Ref:Monitor ON)"))
         Assert.Equal("START", UI(Function() Form.ButtonStart.Text))
-        Connect()
+        Program.Connect()
         Assert.Equal("FTDX101D", UI(Function() Form.IDrtx))
         Assert.Equal("Stand-in capture device", UI(Function() Form.ComboBoxSources.Text))
         UI(Sub() Form.ButtonStart.PerformClick())
@@ -83,7 +77,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub ExtOpensFrmMonitorWithTheChosenModeAndItsOverlay()
         StartOnRadio()
-        Connect()
+        Program.Connect()
         UI(Sub()
                Form.ComboBoxModes.SelectedIndex = 1
                Form.TextBox1.Text = "HDMI 2"

@@ -30,8 +30,7 @@ Public Class TrialTests
         StartProgram("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
         Assert.True(Seen("STARTUP SERIAL Not FOUND - LIMITED TRIAL DEMO"))
         Assert.Contains("<LIMITED DEMO TRIAL>", UI(Function() Form.Text))
-        UI(Sub() Form.Button13.PerformClick())
-        WaitFor(Function() UI(Function() Form.LblDMP.Text) <> "DETECT RTX", 20)
+        Program.Connect()
         ClearMessages()
         UI(Sub()
                Form.TabControl1.SelectedTab = Form.TabPage3

@@ -11,8 +11,7 @@ Public Class WindowTests
         Devices.StartRadio()
         Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf,
                       New Dictionary(Of String, String) From {{"Macro.ini", "[Macro]" & vbCrLf & "Macro1=fa007100000" & vbCrLf & "TITLE1=40M" & vbCrLf}})
-        UI(Sub() Form.Button13.PerformClick())
-        WaitFor(Function() UI(Function() Form.LblDMP.Text) <> "DETECT RTX", 20)
+        Program.Connect()
         onForm = Form
     End Sub
 
