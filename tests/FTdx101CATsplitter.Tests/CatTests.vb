@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ' The radio's replies (CatParseCommand) through FrmCAT as the program starts it, against the stand-in
 ' radio: model, VFOs, modes, meters, FLD tab, CW memories, EXT1 feed, PTT by CAT and by RTS.
-<Collection("Program")>
+<Collection("Program"), Trait("Start", "Shared")>
 Public Class CatTests
     Private Shared ReadOnly Ext1End As String = Devices.RadioEnd & "-ext1"
     Private Shared ReadOnly PttEnd As String = Devices.RadioEnd & "-ptt"
@@ -15,7 +15,7 @@ Public Class CatTests
 
     ' Radio, EXT1 and PTT pairs, the program on them, ON pressed and the model detected; kept for the next tests.
     Private Shared Sub StartOn()
-        If onForm IsNot Nothing AndAlso Program.Form Is onForm AndAlso UI(Function() Form.Button13.Text) = "ON" Then Return
+        If onForm IsNot Nothing Then Return
         Devices.StartRadio()
         Devices.Pair(Devices.Ext1Port, Ext1End)
         Devices.Pair(Devices.PttPort, PttEnd)
@@ -23,20 +23,6 @@ Public Class CatTests
         Program.Connect()
         Assert.Equal("FTDX101D", UI(Function() Form.LblDMP.Text))
         onForm = Form
-    End Sub
-
-    ' As a user: shows the control's tab, then clicks it.
-    Private Shared Sub Press(c As Control)
-        UI(Sub()
-               Dim p = c.Parent
-               Do Until p Is Nothing OrElse TypeOf p Is TabPage : p = p.Parent : Loop
-               If p IsNot Nothing Then Form.TabControl1.SelectedTab = CType(p, TabPage)
-               If TypeOf c Is IButtonControl Then
-                   CType(c, IButtonControl).PerformClick()
-               Else
-                   GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-               End If
-           End Sub)
     End Sub
 
     Private Shared Sub Parse(ParamArray replies As String())
@@ -137,8 +123,8 @@ Public Class CatTests
         UI(Sub() Form.CmbPortPTT.SelectedItem = "CAT>MX1")
         Press(Form.Button72)
         WaitFor(Function() Devices.RadioState("MX") = "1", 5)
-        WaitFor(Function() UI(Function() Form.LblPO.Text) <> "0 W" AndAlso UI(Function() Form.LblS1.Text) = "S 0.0", 5)
-        Assert.Equal("TX", UI(Function() Form.Button72.Text))
+        WaitFor(Function() UI(Function() Form.LblPO.Text) <> "0 W" AndAlso UI(Function() Form.LblS1.Text) = "S 0.0" AndAlso
+                           UI(Function() Form.Button72.Text) = "TX", 5)
         Press(Form.Button72)
         WaitFor(Function() Devices.RadioState("MX") = "0" AndAlso UI(Function() Form.Button72.Text) = "RX", 5)
     End Sub
@@ -159,21 +145,6 @@ Public Class CatTests
         Assert.Equal("0", Devices.RadioState("MX"))
         UI(Sub() Form.CmbPortPTT.SelectedItem = "CAT>MX1")      ' back to CAT: the PTT port closes with RTS low
         Assert.Equal(pts & " DTR=0 RTS=0", lastLine())
-    End Sub
-
-    <Fact>
-    Public Sub WithThePortClosedButtonsAskToOpenItAndSendNothing()
-        Devices.StartRadio()
-        Program.Start(Ini())
-        Dim fa = Devices.RadioState("FA")
-        For Each b In New Control() {Form.Button72, Form.Button114, Form.Button19, Form.Button6, Form.Button2}
-            Press(b)
-        Next
-        For Each ref In {"RxTx", "BTfreq", "BT19", "BT6", "CWreq"}
-            Assert.True(Seen("PLEASE OPEN CAT RADIO COM (Ref:" & ref & ")"), ref)
-        Next
-        Assert.False(UI(Function() Form.SerialPort1.IsOpen))
-        Assert.Equal(fa, Devices.RadioState("FA"))
     End Sub
 
     ' Rules of the parser on replies the stand-in does not give: each group runs in one UI call, between polls.

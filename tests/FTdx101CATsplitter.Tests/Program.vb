@@ -10,7 +10,8 @@ Public Module Program
     ' Button captions ("Yes", "No", "OK", "Cancel") to press on the next message boxes; empty = first button.
     Public ReadOnly Answers As New Queue(Of String)
     Private uiThread As Thread
-    Private uiControl As Control
+    ' One start of the program a process (tests/run.sh): Mono's Windows Forms keeps state of a first start.
+    Private startFailure As Exception
     Private ReadOnly BoxType As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
 
     Public ReadOnly Property CfgDir As String
@@ -32,7 +33,8 @@ Public Module Program
 
     ''' <summary>Writes fileini.ini (and other files of the config folder), then starts the program and waits for Load to end.</summary>
     Public Sub Start(Optional fileini As String = "", Optional files As Dictionary(Of String, String) = Nothing)
-        [Stop]()
+        If startFailure IsNot Nothing Then Throw startFailure
+        If uiThread IsNot Nothing Then Throw New InvalidOperationException("the program was started before in this process; tests/run.sh gives each start its own")
         If Directory.Exists(CfgDir) Then Directory.Delete(CfgDir, True)
         Directory.CreateDirectory(CfgDir)
         File.WriteAllText(Path.Combine(CfgDir, "fileini.ini"), fileini)
@@ -54,35 +56,35 @@ Public Module Program
         uiThread.SetApartmentState(ApartmentState.STA)
         uiThread.IsBackground = True
         uiThread.Start()
-        WaitFor(Function() Form IsNot Nothing AndAlso Not Form.isLoading AndAlso Form.IsHandleCreated, 90)
+        Try
+            WaitFor(Function() Form IsNot Nothing AndAlso Not Form.isLoading AndAlso Form.IsHandleCreated, 90)
+        Catch ex As TimeoutException
+            ' tests/run.sh runs a test whose start did not finish loading once more, in a new process.
+            startFailure = If(Messages.Count = 0, New TimeoutException("the program did not finish loading in 90 s"), ex)
+            Throw startFailure
+        End Try
     End Sub
 
+    'Closes the program at the end of a process's tests, answering "No" if closing asks.
     Public Sub [Stop]()
-        If uiThread Is Nothing Then Return
-        If Form IsNot Nothing AndAlso Form.IsHandleCreated Then
-            Answers.Clear()
-            Answers.Enqueue("No")
-            Try
-                Form.BeginInvoke(Sub() Form.Close())
-            Catch
-            End Try
-        End If
-        ' Under Mono the message loop outlives the main form while other windows (FrmRegister) are open; a UI
-        ' thread left running would read the X events of the next start's windows.
+        If Form Is Nothing OrElse Not Form.IsHandleCreated Then Return
+        Answers.Clear()
+        Answers.Enqueue("No")
+        Try
+            Form.BeginInvoke(Sub() Form.Close())
+        Catch
+        End Try
         Dim sw = Stopwatch.StartNew()
-        Do Until Form Is Nothing OrElse Form.IsDisposed OrElse sw.Elapsed.TotalSeconds > 20
+        Do Until Form.IsDisposed OrElse sw.Elapsed.TotalSeconds > 20
             Thread.Sleep(50)
         Loop
-        uiControl.BeginInvoke(Sub() Application.ExitThread())
-        uiThread.Join(20000)
-        uiThread = Nothing
     End Sub
 
     ' A timer on the UI thread ticks also inside modal loops: it answers each message box.
     Private Sub StartAnswering()
         ' Mono posts every WindowsFormsSynchronizationContext callback (Await, NAudio's events) through one
         ' static control made on the first UI thread of the process: each start needs one on its own UI thread.
-        uiControl = New Control()
+        Dim uiControl As New Control()
         uiControl.CreateControl()
         GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, uiControl)
         Dim t As New Windows.Forms.Timer With {.Interval = 100}
@@ -106,6 +108,20 @@ Public Module Program
     Public Sub Connect()
         UI(Sub() Form.Button13.PerformClick())
         WaitFor(Function() UI(Function() Form.LblDMP.Text <> "DETECT RTX" AndAlso Form.LblDMP.Text <> "PSE WAIT"), 30)
+    End Sub
+
+    ' As a user: shows the control's tab, then clicks it.
+    Public Sub Press(c As Control)
+        UI(Sub()
+               Dim p = c.Parent
+               Do Until p Is Nothing OrElse TypeOf p Is TabPage : p = p.Parent : Loop
+               If p IsNot Nothing Then Form.TabControl1.SelectedTab = CType(p, TabPage)
+               If TypeOf c Is IButtonControl Then
+                   CType(c, IButtonControl).PerformClick()
+               Else
+                   GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+               End If
+           End Sub)
     End Sub
 
     ''' <summary>Runs code on the UI thread and returns its result.</summary>

@@ -10,13 +10,6 @@ Public Class TrialTests
         Return If(m.Success, m.Groups(1).Value, Nothing)
     End Function
 
-    ' Program.Stop leaves its "No" queued when closing asks nothing; the next start's first box would not find it.
-    Private Sub StartProgram(Optional fileini As String = "", Optional files As Dictionary(Of String, String) = Nothing)
-        Program.Stop()
-        Answers.Clear()
-        Program.Start(fileini, files)
-    End Sub
-
     Private Function OpenRegister() As FrmRegister
         Return UI(Function()
                       Form.RegisterToolStripMenuItem.PerformClick()
@@ -27,7 +20,7 @@ Public Class TrialTests
     <Fact>
     Public Sub WithoutASerialRunsInTrialAndTheRawCatSendAnswersTrial()
         Devices.StartRadio()
-        StartProgram("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
+        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
         Assert.True(Seen("STARTUP SERIAL Not FOUND - LIMITED TRIAL DEMO"))
         Assert.Contains("<LIMITED DEMO TRIAL>", UI(Function() Form.Text))
         Program.Connect()
@@ -44,8 +37,8 @@ Public Class TrialTests
     End Sub
 
     <Fact>
-    Public Sub RegisterFormCopiesTheCodeWritesWhatWasTypedAndRestartsInTrial()
-        StartProgram()
+    Public Sub RegisterFormCopiesTheCodeWritesWhatWasTypedAndRestarts()
+        Program.Start()
         Dim reg = OpenRegister()
         UI(Sub() Clipboard.SetText("before"))
         UI(Sub() reg.Button3.PerformClick())
@@ -80,15 +73,19 @@ Public Class TrialTests
         Assert.True(Seen("NOW I RESTART SOFTWARE!"))
         Assert.Equal("12345678901234567890123456789012", Ser("2"))
         Assert.Equal("IK0XYZ", Ser("3"))
-        ' The restart with what was written: the serial is found but matches no hardware ID.
-        StartProgram("", New Dictionary(Of String, String) From {{"ccct.ap", File.ReadAllText(Ccct)}})
+    End Sub
+
+    ' The restart with what the register form wrote: the serial is found but matches no hardware ID.
+    <Fact>
+    Public Sub AWrittenSerialIsFoundButMatchesNoMachineSoTheStartStaysInTrial()
+        Program.Start("", New Dictionary(Of String, String) From {{"ccct.ap", "[Ser]" & vbCrLf & "2=12345678901234567890123456789012" & vbCrLf & "3=IK0XYZ" & vbCrLf}})
         Assert.False(Seen("STARTUP SERIAL Not FOUND"))
         Assert.Contains("<LIMITED DEMO TRIAL>", UI(Function() Form.Text))
     End Sub
 
     <Fact>
     Public Sub TrialTimeoutCopiesTheCodeAndEndsTheProgramsProcessesByTaskkill()
-        StartProgram()
+        Program.Start()
         ' A second copy of the program, run as a user runs it (mono FTdx101CATsplitter.exe); this test
         ' runs inside mono xunit.console.exe, which taskkill /IM ftdx101* leaves alone.
         Dim other = Process.Start(New ProcessStartInfo("mono", """" & GetType(FrmCAT).Assembly.Location & """") With {.UseShellExecute = False})

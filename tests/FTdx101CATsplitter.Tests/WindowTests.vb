@@ -1,13 +1,13 @@
 Imports System.Drawing
 
 ''' <summary>The windows the main form opens: the external macro window and the EQ chart.</summary>
-<Collection("Program")>
+<Collection("Program"), Trait("Start", "Shared")>
 Public Class WindowTests
     Private Shared onForm As FrmCAT
 
     ' The program on the stand-in radio, ON pressed and the model detected; kept for the next test.
     Private Shared Sub StartOn()
-        If onForm IsNot Nothing AndAlso Program.Form Is onForm AndAlso UI(Function() Form.Button13.Text) = "ON" Then Return
+        If onForm IsNot Nothing Then Return
         Devices.StartRadio()
         Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf,
                       New Dictionary(Of String, String) From {{"Macro.ini", "[Macro]" & vbCrLf & "Macro1=fa007100000" & vbCrLf & "TITLE1=40M" & vbCrLf}})
