@@ -571,7 +571,7 @@ Partial Public Class FrmCAT
 
     Private Sub Label254_Click(sender As Object, e As EventArgs) Handles Label254.Click
         On Error Resume Next
-
+        FrmMacro.Close()
         Dim TitoloMacro3 As String = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE3", "", False)
         If Trim(TitoloMacro3) = "" Then TitoloMacro3 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO3 title:", "TITLE MACRO3", TitoloMacro3)

@@ -410,7 +410,7 @@ Partial Public Class FrmCAT
             Case 18000000 To 18200000
                 If ChkAntMain.Checked = False Then LblDetectBand.Text = "17m"
                 comboBoxText = If(CmbWiFiANT17.Text = "OFF", "", (CInt(Mid(CmbWiFiANT17.Text, 6, 1)) - 1).ToString())
-            Case 21000000 To 21150000
+            Case 21000000 To 21500000
                 If ChkAntMain.Checked = False Then LblDetectBand.Text = "15m"
                 comboBoxText = If(CmbWiFiANT15.Text = "OFF", "", (CInt(Mid(CmbWiFiANT15.Text, 6, 1)) - 1).ToString())
             Case 24800000 To 25000000

@@ -667,7 +667,15 @@ Partial Public Class FrmCAT
                 HScrollBar30, HScrollBar31, HScrollBar32, HScrollBar33, HScrollBar34, HScrollBar35,
                 HScrollBar36, HScrollBar37, HScrollBar38, HScrollBar39, HScrollBar40, HScrollBar41}
             CatBar(eq(bar - 24), k)
-            If bar = 24 AndAlso m = "991" Then Label184.Text = If(k = 0, "OFF", Str(k * 100) & "Hz")
+            ' Its value label (Label184..201) in the form its Scroll handler computes: frequency "OFF" or
+            ' " 700Hz" (band offsets 0/600/1400 Hz), level "+03"/"-04", width "05".
+            Dim i As Integer = bar - 24, v2 As Integer = eq(i).Value
+            Select Case i Mod 3
+                Case 0 : v = If(v2 = 0, "OFF", Str(v2 * 100 + {0, 600, 1400}((i \ 3) Mod 3)) & "Hz")
+                Case 1 : v = If(v2 < 0, "-", "+") & Math.Abs(v2).ToString("00")
+                Case 2 : v = v2.ToString("00")
+            End Select
+            TabPage9.Controls("Label" & (184 + i)).Text = v
             Exit Sub
         End If
 

@@ -42,7 +42,7 @@ Partial Public Class FrmCAT
         Chk8chr.Checked = ReadINI
 
 
-        ReadINI = IniRead(AppPath2 & "\fileini.ini", "COM2-SPE", "Chk8chr2", "", False)
+        ReadINI = IniRead(AppPath2 & "\fileini.ini", "COM2-EXT", "Chk8chr2", "", False)
         Chk8chr2.Checked = ReadINI
 
 
@@ -106,9 +106,8 @@ Partial Public Class FrmCAT
         ChkFT8Band.Checked = ReadINI
 
         ReadINI = IniRead(AppPath2 & "\fileini.ini", "HTemperature", "HTemperature", "", False)
-        ' Only values strictly between 20 and 50 are kept; anything else becomes 38. For example
-        ' 50 gives 38, and 45 stays 45.
-        If ReadINI Is Nothing OrElse ReadINI <= 20 OrElse ReadINI >= 50 Then
+        ' Values from 20 to 50 are kept, as SAVE keeps them; anything else becomes 38.
+        If ReadINI Is Nothing OrElse ReadINI < 20 OrElse ReadINI > 50 Then
             ReadINI = 38
         End If
         TextBox16.Text = Trim(ReadINI)

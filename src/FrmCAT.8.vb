@@ -653,7 +653,7 @@ Partial Public Class FrmCAT
 
 
         SafeWrite(VMa + ";")
-        SafeWrite(VMa & "RL" + ";")
+        SafeWrite("RL0" + ";")
     End Sub
 
 

@@ -65,6 +65,10 @@ Public Class WindowTests
         drag(Form.HScrollBar24, AddressOf Form.HScrollBar24_Scroll)
         drag(Form.HScrollBar25, AddressOf Form.HScrollBar25_Scroll)
         drag(Form.HScrollBar26, AddressOf Form.HScrollBar26_Scroll)
+        ' The radio's read-back sets the value labels beside the sliders (the handlers write none).
+        Dim f = UI(Function() Form.HScrollBar24.Value), l = UI(Function() Form.HScrollBar25.Value)
+        WaitFor(Function() UI(Function() Form.Label184.Text) = If(f = 0, "OFF", Str(f * 100) & "Hz") AndAlso
+                           UI(Function() Form.Label185.Text) = If(l < 0, "-", "+") & Math.Abs(l).ToString("00"), 5)
         Pause(1000)
         Dim after = chart()
         Assert.Null(OpenForm("EqTAB"))
