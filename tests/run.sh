@@ -11,6 +11,7 @@ bash stubs/native/build.sh >/dev/null
 sh stubs/sound/build.sh >/dev/null
 for p in radio web; do flock /tmp/ftdx-build.lock dotnet build -nologo -v q stubs/$p/$p.vbproj -c Release -o stubs/$p/bin >/dev/null; done
 out=$(realpath -m "${TESTS_OUT:-tests/bin}")
+mkdir -p "$out"
 flock /tmp/ftdx-build.lock dotnet build -nologo -v q tests/FTdx101CATsplitter.Tests/FTdx101CATsplitter.Tests.vbproj -c Release -o "$out" "${BUILD_ARGS[@]}" > "$out.log" 2>&1 || { grep -E " error " "$out.log" | sort -u; exit 1; }
 runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net452/xunit.console.exe)
 export HOME=$(mktemp -d) MONO_IOMAP=all
@@ -78,7 +79,7 @@ for name, filt, tests in units:
 
 failed = [t for t, (r, m) in final.items() if r == "Fail"]
 for t in failed:
-    print("FAILED " + t + ": " + ((final[t][1] or "").strip().splitlines() or [""])[0])
+    print("FAILED " + t + ": " + ((final[t][1] or "").replace("\\n", "\n").strip().splitlines() or [""])[0])
 passed = sum(r == "Pass" for r, m in final.values())
 skipped = sum(r == "Skip" for r, m in final.values())
 print(f"{passed} passed, {len(failed)} failed, {skipped} skipped in {int(time.time() - began)} s")

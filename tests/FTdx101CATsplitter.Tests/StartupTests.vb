@@ -30,4 +30,21 @@ Public Class StartupTests
         Assert.False(UI(Function() Form.SerialPort1.IsOpen))
         Assert.Equal(fa, Devices.RadioState("FA"))
     End Sub
+
+    ' J27: what the start loads from fileini.ini, SAVE (Button50) writes back unchanged, so the next start
+    ' loads it again.
+    <Fact>
+    Public Sub SaveWritesBackWhatTheStartLoaded()
+        Dim saved = {"COM1-YAESU|BAUD1|9600", "COM2-SPE|Chk8chr|True", "COM2-EXT|Chk8chr2|True", "SWR-alarm|SWR|True",
+                     "SPLITx2|Split|True", "Polling|TxtPollingMS|250", "HTemperature|HTemperature|50"}.Select(Function(l) l.Split("|"c)).ToArray()
+        Program.Start(String.Concat(saved.Select(Function(v) "[" & v(0) & "]" & vbCrLf & v(1) & "=" & v(2) & vbCrLf)))
+        Assert.True(UI(Function() Form.Chk8chr2.Checked))
+        Assert.Equal("50", UI(Function() Form.TextBox16.Text))
+        Press(Form.Button50)
+        Assert.True(Seen("OK - CONFIG SAVED"))
+        Dim ini = File.ReadAllText(Path.Combine(CfgDir, "fileini.ini"))
+        For Each v In saved
+            Assert.Matches("(?s)\[" & v(0) & "\][^\[]*\n" & v(1) & "=" & v(2) & "\r?\n", ini)
+        Next
+    End Sub
 End Class
