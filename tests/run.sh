@@ -26,7 +26,7 @@ began = time.time()
 # Units: (name, runner filter, test names) from the <Fact> methods of each class in the test sources.
 units = []
 for f in sorted(glob.glob(src + "/*.vb")):
-    for attrs, cls, body in re.findall(r'((?:^<.*>\s*\n)*)^Public Class (\w+)\s*\n(.*?)^End Class', open(f).read(), re.M | re.S):
+    for attrs, cls, body in re.findall(r'((?:^<[^\n]*>\s*\n)*)^Public Class (\w+)\s*\n(.*?)^End Class', open(f).read(), re.M | re.S):
         tests = [t for t in re.findall(r'<Fact>\s*\n\s*Public Sub (\w+)', body)
                  if not only or cls in only or cls + "." + t in only]
         if not tests:
@@ -79,7 +79,7 @@ for name, filt, tests in units:
 
 failed = [t for t, (r, m) in final.items() if r == "Fail"]
 for t in failed:
-    print("FAILED " + t + ": " + ((final[t][1] or "").replace("\\n", "\n").strip().splitlines() or [""])[0])
+    print("FAILED " + t + ": " + ((final[t][1] or "").replace("\\r", "").replace("\\n", "\n").strip().splitlines() or [""])[0])
 passed = sum(r == "Pass" for r, m in final.values())
 skipped = sum(r == "Skip" for r, m in final.values())
 print(f"{passed} passed, {len(failed)} failed, {skipped} skipped in {int(time.time() - began)} s")

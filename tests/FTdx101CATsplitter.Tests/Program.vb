@@ -9,6 +9,8 @@ Public Module Program
     Public ReadOnly Messages As New List(Of String)
     ' Button captions ("Yes", "No", "OK", "Cancel") to press on the next message boxes; empty = first button.
     Public ReadOnly Answers As New Queue(Of String)
+    ' Texts to type into the next InputBoxes (Mono's InputBox is a plain Form); none queued = left open.
+    Public ReadOnly InputAnswers As New Queue(Of String)
     Private uiThread As Thread
     ' One start of the program a process (tests/run.sh): Mono's Windows Forms keeps state of a first start.
     Private startFailure As Exception
@@ -91,6 +93,10 @@ Public Module Program
         AddHandler t.Tick, Sub()
                                If Form Is Nothing Then Form = TryCast(Application.OpenForms("FrmCAT"), FrmCAT)
                                For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType() Is GetType(Form) AndAlso f.Visible AndAlso f.AcceptButton IsNot Nothing AndAlso InputAnswers.Count > 0 Then
+                                       f.Controls.OfType(Of TextBox).Single().Text = InputAnswers.Dequeue()
+                                       f.AcceptButton.PerformClick()
+                                   End If
                                    If f.GetType() IsNot BoxType OrElse Not f.Visible Then Continue For
                                    SyncLock Messages
                                        Messages.Add(CStr(BoxType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
@@ -108,6 +114,12 @@ Public Module Program
     Public Sub Connect()
         UI(Sub() Form.Button13.PerformClick())
         WaitFor(Function() UI(Function() Form.LblDMP.Text <> "DETECT RTX" AndAlso Form.LblDMP.Text <> "PSE WAIT"), 30)
+        ' Replies to ON's first full poll (TX;MX; among them) are still coming, and a late one would undo a
+        ' press. The radio answers in order: once its "?;" to an unknown command sent now is counted in
+        ' Label271, the poll's replies have all been read.
+        Dim q = UI(Function() Form.Label271.Text)
+        CallPrivate("SafeWrite", "ZZ;")
+        WaitFor(Function() UI(Function() Form.Label271.Text) <> q, 30)
     End Sub
 
     ' As a user: shows the control's tab, then clicks it.
