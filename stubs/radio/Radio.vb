@@ -202,12 +202,14 @@ Module Radio
     End Function
 
     ' BSnn band key: the VFO that VS selects (MAIN FA, SUB FB) goes to the band's usual frequency
-    ' (nn 00-10: 1.8 to 50 MHz, 11 general coverage, 14-16 the FT991's 144 MHz, 430 MHz and air bands).
+    ' (nn 00-10: 1.8 to 50 MHz, 11 general coverage, 14-16 the FT991's 144 MHz, 430 MHz and air bands);
+    ' the last key is kept as BS.
     Private Function BandKey(band As String) As Boolean
         Dim i = Array.IndexOf("00 01 02 03 04 05 06 07 08 09 10 11 14 15 16".Split(" "c), band)
         If i < 0 Then Return False
         Dim f = "001840000 003573000 005357000 007074000 010136000 014074000 018100000 021074000 024915000 028074000 050313000 009500000 144174000 432174000 118000000".Split(" "c)
         State(If(State("VS") = "1", "FB", "FA")) = f(i)
+        State("BS") = band
         Return True
     End Function
 
@@ -215,6 +217,9 @@ Module Radio
         If key = "IF" Then Return "IF" & Info("FA", "MD0", "CF001") & ";"
         If key = "OI" Then Return "OI" & Info("FB", "MD1", "CF101") & ";"
         If key.StartsWith("RM", StringComparison.Ordinal) AndAlso key.Length = 3 Then
+            ' A set "RMnvvv;" (no real radio has it) holds meter n at vvv, e.g. a hot or cool TEMP (RM9).
+            Dim held As String = Nothing
+            If State.TryGetValue(key, held) AndAlso held.Length = 3 Then Return key & held & "000;"
             Return key & Meter(key(2)).ToString("000") & "000;"
         End If
         Dim v As String = Nothing
