@@ -6,7 +6,6 @@ Imports System.Reflection
 Public Class CatTests
     Private Shared ReadOnly Ext1End As String = Devices.RadioEnd & "-ext1"
     Private Shared ReadOnly PttEnd As String = Devices.RadioEnd & "-ptt"
-    Private Shared onForm As FrmCAT
 
     Private Shared Function Ini() As String
         Return "[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "[COM2-SPE]" & vbCrLf & "COM2=" & Devices.Ext1Port & vbCrLf &
@@ -15,14 +14,9 @@ Public Class CatTests
 
     ' Radio, EXT1 and PTT pairs, the program on them, ON pressed and the model detected; kept for the next tests.
     Private Shared Sub StartOn()
-        If onForm IsNot Nothing Then Return
-        Devices.StartRadio()
         Devices.Pair(Devices.Ext1Port, Ext1End)
         Devices.Pair(Devices.PttPort, PttEnd)
-        Program.Start(Ini())
-        Program.Connect()
-        Assert.Equal("FTDX101D", UI(Function() Form.LblDMP.Text))
-        onForm = Form
+        StartConnected(Ini())
     End Sub
 
     Private Shared Sub Parse(ParamArray replies As String())

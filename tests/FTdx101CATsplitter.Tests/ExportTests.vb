@@ -7,9 +7,7 @@ Imports Microsoft.Office.Interop
 Public Class ExportTests
 
     Private Shared Sub StartOn()
-        Devices.StartRadio()
-        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
-        Program.Connect()
+        StartConnected("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
         UI(Sub() Form.TabControl1.SelectedTab = Form.TabPage3)
     End Sub
 

@@ -6,35 +6,6 @@ Imports System.Text.RegularExpressions
 ' J19 repeater channel) against the stand-in FTDX101D, CAT ON; trial allows keyer 1 and CH1 only.
 <Collection("Program"), Trait("Start", "Shared")>
 Public Class MemoryTests
-    Private Shared onForm As FrmCAT
-
-    ' The program on the stand-in radio, ON pressed and the model detected; kept for the next tests.
-    Private Shared Sub StartOn()
-        If onForm IsNot Nothing Then Return
-        Devices.StartRadio()
-        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
-        Program.Connect()
-        Assert.Equal("FTDX101D", UI(Function() Form.LblDMP.Text))
-        onForm = Form
-    End Sub
-
-    ' As a user: brings the control's tab to the front.
-    Private Shared Sub ShowTabOf(c As Control)
-        UI(Sub()
-               Dim p = c.Parent
-               Do Until p Is Nothing OrElse TypeOf p Is TabPage : p = p.Parent : Loop
-               If p IsNot Nothing Then Form.TabControl1.SelectedTab = CType(p, TabPage)
-           End Sub)
-    End Sub
-
-    Private Shared Sub Drag(bar As ScrollBar, v As Integer)
-        ShowTabOf(bar)
-        UI(Sub()
-               bar.Value = v
-               GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, {New ScrollEventArgs(ScrollEventType.EndScroll, v)})
-           End Sub)
-    End Sub
-
     Private Shared Sub MouseDown(c As Control, b As MouseButtons)
         ShowTabOf(c)
         UI(Sub() GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(b, 1, 5, 5, 0)}))
@@ -53,7 +24,7 @@ Public Class MemoryTests
 
     <Fact>
     Public Sub CatMonitorShowsTheFilteredRepliesOrAllWithAllCat()
-        StartOn()
+        StartConnected()
         UI(Sub()
                Form.CbScrollCMD.Checked = False
                Form.TxtCAT.Text = "FA"
@@ -67,7 +38,7 @@ Public Class MemoryTests
 
     <Fact>
     Public Sub RttyAndPskMemoriesListTheRadiosTexts()
-        StartOn()
+        StartConnected()
         CallPrivate("SafeWrite", "EM01CQ RTTY DE TEST;EM05TU 73;EM11CQ PSK DE TEST;EM15PSK 73;")   ' the radio's texts, set by CAT
         WaitFor(Function() Devices.RadioState("EM15") = "PSK 73", 5)
         Dim listed = Function() Monitor().Where(Function(l) l.StartsWith("EM") AndAlso l.Contains(" =>")).ToArray()
@@ -84,7 +55,7 @@ Public Class MemoryTests
 
     <Fact>
     Public Sub KeyerMemoryOnePlaysByModeAndRepeatsUntilStopped()
-        StartOn()
+        StartConnected()
         Press(Form.Button19)                                    ' main USB: voice memory PB01
         WaitFor(Function() UI(Function() Form.LblModeMain.Text) = "USB", 5)
         Press(Form.Button135)
@@ -111,7 +82,7 @@ Public Class MemoryTests
 
     <Fact>
     Public Sub AudioPresetRightClickSavesLeftClickSendsItBack()
-        StartOn()
+        StartConnected()
         Dim bars = UI(Function() New ScrollBar() {Form.HScrollBar22, Form.HScrollBar21, Form.HScrollBar2, Form.HScrollBar6, Form.HScrollBar16})
         Dim keys = {"EX010411", "EX010415", "AO", "MG", "PL"}             ' DATA, RPORT, AMC, MIC, PROC
         Dim onRadio = Function(v As Integer()) Enumerable.Range(0, 5).All(Function(i) Devices.RadioState(keys(i)) = v(i).ToString("000") AndAlso UI(Function() bars(i).Value) = v(i))
@@ -132,7 +103,7 @@ Public Class MemoryTests
 
     <Fact>
     Public Sub RepeaterChannelOneTunesTheRadioAndIsSavedAndLoaded()
-        StartOn()
+        StartConnected()
         ShowTabOf(Form.BtMrtx1)
         UI(Sub() Form.CmbCodeCH1.SelectedIndex = 12)           ' tone "012 100.0" (choosing it tunes CH1 as it is)
         UI(Sub()

@@ -6,9 +6,7 @@ Imports System.Drawing
 Public Class PanelTests
 
     Private Shared Sub StartOn(Optional fileini As String = "")
-        Devices.StartRadio()
-        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & fileini)
-        Program.Connect()
+        StartConnected("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & fileini)
     End Sub
 
     ' As a user types into a box and presses Enter.

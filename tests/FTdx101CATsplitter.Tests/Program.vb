@@ -12,6 +12,7 @@ Public Module Program
     ' Texts to type into the next InputBoxes (Mono's InputBox is a plain Form); none queued = left open.
     Public ReadOnly InputAnswers As New Queue(Of String)
     Private uiThread As Thread
+    Private connected As Boolean
     ' One start of the program a process (tests/run.sh): Mono's Windows Forms keeps state of a first start.
     Private startFailure As Exception
     Private ReadOnly BoxType As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
@@ -122,12 +123,41 @@ Public Module Program
         WaitFor(Function() UI(Function() Form.Label271.Text) <> q, 30)
     End Sub
 
-    ' As a user: shows the control's tab, then clicks it.
-    Public Sub Press(c As Control)
+    ''' <summary>
+    ''' For a class whose tests share one start: the stand-in radio (FTDX101D) on the CAT port named in fileini
+    ''' (COM1 alone if none), the program started, ON pressed and the model detected. Later calls return.
+    ''' </summary>
+    Public Sub StartConnected(Optional fileini As String = Nothing, Optional files As Dictionary(Of String, String) = Nothing)
+        If connected Then Return
+        Devices.StartRadio()
+        Start(If(fileini, "[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf), files)
+        Connect()
+        Assert.Equal("FTDX101D", UI(Function() Form.LblDMP.Text))
+        connected = True
+    End Sub
+
+    ' As a user: brings the control's tab to the front.
+    Public Sub ShowTabOf(c As Control)
         UI(Sub()
                Dim p = c.Parent
                Do Until p Is Nothing OrElse TypeOf p Is TabPage : p = p.Parent : Loop
                If p IsNot Nothing Then Form.TabControl1.SelectedTab = CType(p, TabPage)
+           End Sub)
+    End Sub
+
+    ' As a user drags a slider on its tab: the new value, then its Scroll event.
+    Public Sub Drag(bar As ScrollBar, value As Integer)
+        ShowTabOf(bar)
+        UI(Sub()
+               bar.Value = value
+               GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, {New ScrollEventArgs(ScrollEventType.EndScroll, value)})
+           End Sub)
+    End Sub
+
+    ' As a user: shows the control's tab, then clicks it.
+    Public Sub Press(c As Control)
+        ShowTabOf(c)
+        UI(Sub()
                If TypeOf c Is IButtonControl Then
                    CType(c, IButtonControl).PerformClick()
                Else

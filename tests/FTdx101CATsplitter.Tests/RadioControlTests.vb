@@ -4,27 +4,6 @@ Imports System.Drawing
 ' receiver controls, power, automatic antenna by band.
 <Collection("Program"), Trait("Start", "Shared")>
 Public Class RadioControlTests
-    Private Shared onForm As FrmCAT
-
-    ' The program on the stand-in radio, ON pressed and the model detected; kept for the next tests.
-    Private Shared Sub StartOn()
-        If onForm IsNot Nothing Then Return
-        Devices.StartRadio()
-        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf)
-        Program.Connect()
-        Assert.Equal("FTDX101D", UI(Function() Form.LblDMP.Text))
-        onForm = Form
-    End Sub
-
-    ' As a user drags a slider on its tab: the new value, then its Scroll handler.
-    Private Shared Sub Drag(bar As ScrollBar, value As Integer)
-        UI(Sub()
-               Form.TabControl1.SelectedTab = CType(bar.Parent, TabPage)
-               bar.Value = value
-           End Sub)
-        CallPrivate(bar.Name & "_Scroll", bar, New ScrollEventArgs(ScrollEventType.EndScroll, value))
-    End Sub
-
     ' Holds (VS, FT, ST, FR, PC, RA, RL, AN come with the full poll every 6 s), and still holds once the
     ' replies to a poll sent just before a press have come in.
     Private Shared Sub Settles(cond As Func(Of Boolean))
@@ -35,7 +14,7 @@ Public Class RadioControlTests
 
     <Fact>
     Public Sub BandKeysRecallTheBandStackOrSetTheFt8Frequency()
-        StartOn()
+        StartConnected()
         UI(Sub() Form.ChkFT8Band.Checked = False)
         Press(Form.Button33)                                    ' SUB selected: a MAIN band key goes VS0;BSnn;VS1;
         Settles(Function() Devices.RadioState("VS") = "1" AndAlso UI(Function() Form.Button33.ForeColor = Color.Red))
@@ -55,7 +34,7 @@ Public Class RadioControlTests
 
     <Fact>
     Public Sub SplitTxRxVfoAndMainSubButtonsSetTheRadioAndFollowItsReplies()
-        StartOn()
+        StartConnected()
         CallPrivate("SafeWrite", "FR00;FT2;ST0;VS0;FB007000000;")  ' both receivers on, TX on A, no split, MAIN
         Dim state = Function(k As String, v As String) Devices.RadioState(k) = v
         Dim fore = Function(b As Button, c As Color) UI(Function() b.ForeColor = c)
@@ -83,7 +62,7 @@ Public Class RadioControlTests
 
     <Fact>
     Public Sub DnrLevelSliderAndAttButtonSetTheRadioAndShowItsState()
-        StartOn()
+        StartConnected()
         Drag(Form.HScrollBar7, 12)                              ' DNR level, read back with RL0;
         WaitFor(Function() Devices.RadioState("RL0") = "12" AndAlso UI(Function() Form.HScrollBar7.Value) = 12)
         CallPrivate("SafeWrite", "RL003;")                      ' as the radio's own knob would
@@ -99,7 +78,7 @@ Public Class RadioControlTests
 
     <Fact>
     Public Sub PowerPresetAndSliderSetThePowerAndTheLabelFollows()
-        StartOn()
+        StartConnected()
         Press(Form.Button193)                                   ' 50 W preset, read back with PC;
         WaitFor(Function() Devices.RadioState("PC") = "050" AndAlso UI(Function() Form.LblPwr.Text) = "50" AndAlso
                            UI(Function() Form.HScrollBar1.Value) = 50)
@@ -109,7 +88,7 @@ Public Class RadioControlTests
 
     <Fact>
     Public Sub AutoAntennaSendsEachBandsAntennaOnABandChange()
-        StartOn()
+        StartConnected()
         UI(Sub()
                Form.ChkAntMain.Checked = False
                Form.ChkFT8Band.Checked = True

@@ -3,16 +3,9 @@ Imports System.Drawing
 ''' <summary>The windows the main form opens: the external macro window and the EQ chart.</summary>
 <Collection("Program"), Trait("Start", "Shared")>
 Public Class WindowTests
-    Private Shared onForm As FrmCAT
-
     ' The program on the stand-in radio, ON pressed and the model detected; kept for the next test.
     Private Shared Sub StartOn()
-        If onForm IsNot Nothing Then Return
-        Devices.StartRadio()
-        Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf,
-                      New Dictionary(Of String, String) From {{"Macro.ini", "[Macro]" & vbCrLf & "Macro1=fa007100000" & vbCrLf & "TITLE1=40M" & vbCrLf}})
-        Program.Connect()
-        onForm = Form
+        StartConnected(files:=New Dictionary(Of String, String) From {{"Macro.ini", "[Macro]" & vbCrLf & "Macro1=fa007100000" & vbCrLf & "TITLE1=40M" & vbCrLf}})
     End Sub
 
     ' A user brings a tab to the front before clicking its buttons (PerformClick needs a visible button).
@@ -56,15 +49,9 @@ Public Class WindowTests
                     End Function
         Dim before = chart()
         ' EQ1 frequency, level and width each one step on, as a user drags them.
-        Dim drag = Sub(s As HScrollBar, scrolled As ScrollEventHandler)
-                       UI(Sub()
-                              s.Value = If(s.Value = s.Maximum, s.Minimum, s.Value + 1)
-                              scrolled(s, New ScrollEventArgs(ScrollEventType.EndScroll, s.Value))
-                          End Sub)
-                   End Sub
-        drag(Form.HScrollBar24, AddressOf Form.HScrollBar24_Scroll)
-        drag(Form.HScrollBar25, AddressOf Form.HScrollBar25_Scroll)
-        drag(Form.HScrollBar26, AddressOf Form.HScrollBar26_Scroll)
+        For Each s In {Form.HScrollBar24, Form.HScrollBar25, Form.HScrollBar26}
+            Drag(s, UI(Function() If(s.Value = s.Maximum, s.Minimum, s.Value + 1)))
+        Next
         ' The radio's read-back sets the value labels beside the sliders (the handlers write none).
         Dim f = UI(Function() Form.HScrollBar24.Value), l = UI(Function() Form.HScrollBar25.Value)
         WaitFor(Function() UI(Function() Form.Label184.Text) = If(f = 0, "OFF", Str(f * 100) & "Hz") AndAlso
