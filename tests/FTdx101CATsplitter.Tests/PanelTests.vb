@@ -65,7 +65,7 @@ Public Class PanelTests
         StartOn("[AutoStart]" & vbCrLf & "AutoStart=False" & vbCrLf & "[HTemperature]" & vbCrLf & "HTemperature=30" & vbCrLf)
         Press(Form.ChkAutostart)                                            ' Check Power OFF TEMP on
         ' The stand-in radio holds its TEMP meter (RM9) at a set value.
-        Dim temp = Sub(raw As String) UI(Sub() Form.SerialPort1.Write("RM9" & raw & ";"))
+        Dim temp = Sub(raw As String) CallPrivate("SafeWrite", "RM9" & raw & ";")
         temp("200")                                                         ' 78 °C
         WaitFor(Function() UI(Function() Form.LblTEMP.Text) = "78 °C", 10)
         Answers.Enqueue("Yes")
