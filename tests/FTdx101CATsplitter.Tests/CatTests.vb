@@ -115,12 +115,18 @@ Public Class CatTests
     Public Sub PttByCatKeysTheRadioAndTheMetersShowTransmit()
         StartOn()
         UI(Sub() Form.CmbPortPTT.SelectedItem = "CAT>MX1")
-        Press(Form.Button72)
-        WaitFor(Function() Devices.RadioState("MX") = "1", 5)
-        WaitFor(Function() UI(Function() Form.LblPO.Text) <> "0 W" AndAlso UI(Function() Form.LblS1.Text) = "S 0.0" AndAlso
-                           UI(Function() Form.Button72.Text) = "TX", 5)
-        Press(Form.Button72)
-        WaitFor(Function() Devices.RadioState("MX") = "0" AndAlso UI(Function() Form.Button72.Text) = "RX", 5)
+        ' The reply to a TX;MX; poll sent just before a press can undo the caption until Timer2's next full poll.
+        Dim poll = UI(Function() Form.Timer2.Interval) \ 1000 + 2
+        Try
+            Press(Form.Button72)
+            WaitFor(Function() Devices.RadioState("MX") = "1", 5)
+            WaitFor(Function() UI(Function() Form.LblPO.Text) <> "0 W" AndAlso UI(Function() Form.LblS1.Text) = "S 0.0" AndAlso
+                               UI(Function() Form.Button72.Text) = "TX", poll)
+            Press(Form.Button72)
+            WaitFor(Function() Devices.RadioState("MX") = "0" AndAlso UI(Function() Form.Button72.Text) = "RX", poll)
+        Finally
+            If Devices.RadioState("MX") <> "0" Then CallPrivate("SafeWrite", "MX0;MX;")   ' the next tests need it unkeyed
+        End Try
     End Sub
 
     ' Needs PTY_MODEM_LOG (tests/run.sh): the modem-line stand-in logs each DTR/RTS change of a pty.

@@ -60,7 +60,9 @@ Public Module Program
         uiThread.IsBackground = True
         uiThread.Start()
         Try
-            WaitFor(Function() Form IsNot Nothing AndAlso Not Form.isLoading AndAlso Form.IsHandleCreated, 90)
+            ' Mono runs Load inside the window's creation, before the form records its UI thread: until then
+            ' InvokeRequired is False and Invoke runs on the caller's thread (and a timer started there never ticks).
+            WaitFor(Function() Form IsNot Nothing AndAlso Not Form.isLoading AndAlso Form.IsHandleCreated AndAlso Form.InvokeRequired, 90)
         Catch ex As TimeoutException
             ' tests/run.sh runs a test whose start did not finish loading once more, in a new process.
             startFailure = If(Messages.Count = 0, New TimeoutException("the program did not finish loading in 90 s"), ex)
