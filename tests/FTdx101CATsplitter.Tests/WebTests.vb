@@ -59,9 +59,7 @@ Public Class WebTests
         l.Stop()
         Try
             StartWeb("switch http://127.0.0.1:" & port & "/", "http://127.0.0.1:" & port & "/xml", "<response>Off</response>")
-            Devices.StartRadio()
-            Program.Start("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
-            Program.Connect()
+            StartConnected("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
             WaitFor(Function() UI(Function() Form.LblQrgA.Text).Contains("14.074"), 10)
             ' ANT tab settings: the switch's address, MAIN's frequency, antenna 3 on 20 m. In trial LOAD
             ' (BtAntLoad) answers "TRIAL" and never sets WifiON; the issue lets the test set it.

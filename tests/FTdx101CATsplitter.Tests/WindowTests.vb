@@ -8,11 +8,6 @@ Public Class WindowTests
         StartConnected(files:=New Dictionary(Of String, String) From {{"Macro.ini", "[Macro]" & vbCrLf & "Macro1=fa007100000" & vbCrLf & "TITLE1=40M" & vbCrLf}})
     End Sub
 
-    ' A user brings a tab to the front before clicking its buttons (PerformClick needs a visible button).
-    Private Shared Sub ShowTab(page As TabPage)
-        UI(Sub() CType(page.Parent, TabControl).SelectedTab = page)
-    End Sub
-
     ' The named window of the running program (under Mono, OpenForms also lists those of a program closed before).
     Private Shared Function OpenForm(name As String) As Form
         Return UI(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = name AndAlso Not f.InvokeRequired))
@@ -21,8 +16,7 @@ Public Class WindowTests
     <Fact>
     Public Sub MacroWindowButtonSendsThatMacro()
         StartOn()
-        ShowTab(Form.TabPage12)
-        UI(Sub() Form.Button189.PerformClick())
+        Press(Form.Button189)
         Dim w = OpenForm("FrmMacro")
         Dim first = UI(Function() w.Controls.OfType(Of Button)().First(Function(b) CInt(b.Tag) = 0))
         Assert.Equal("40M", UI(Function() first.Text))
@@ -36,7 +30,7 @@ Public Class WindowTests
     <Fact>
     Public Sub EqChartFollowsTheBandSliders()
         StartOn()
-        ShowTab(Form.TabPage9)
+        ShowTabOf(Form.BtEQtab)                                 ' PerformClick needs a visible button
         Pause(1500)
         ' Opens the chart with EQ CHART, draws it, and closes it with a second press.
         Dim chart = Function() As Bitmap
