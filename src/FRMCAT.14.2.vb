@@ -42,9 +42,10 @@ Partial Public Class FrmCAT
 
     ''' <summary>
     ''' Shared handler for the antenna buttons, including Button150 and Button151. Unlike those, it
-    ''' has no port-open check and no On Error Resume Next.
+    ''' has no On Error Resume Next.
     ''' </summary>
     Private Sub OtherButtonsAnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click, Button91.Click, Button90.Click, Button89.Click, Button74.Click, Button63.Click, Button155.Click, Button154.Click, Button153.Click, Button152.Click, Button151.Click, Button150.Click
+        If Not SerialPort1.IsOpen Or Button13.Text = "OFF" Then MsgBox("PLEASE OPEN CAT RADIO COM (Ref:ANT)") : Exit Sub
         ' The same AN0;AN1; pair is written both before and after the auto-detect steps.
         SerialPort1.Write("AN0;AN1;")
         If ChkAntWiFi.Checked = True Then
