@@ -388,13 +388,13 @@ Partial Public Class FrmCAT
     Private Sub RRF300A()
         On Error Resume Next
 
-        SerialPort1.Write("NA01;")
-
 
         If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF300A)")
             Exit Sub
         End If
+
+        SerialPort1.Write("NA01;")
 
         ' Any ID beginning with FTDX101 matches, as well as FTDX10 exactly. Other models get no RF
         ' command, only the SH width.
@@ -436,12 +436,12 @@ Partial Public Class FrmCAT
     Private Sub RRF600A()
         On Error Resume Next
 
-        SerialPort1.Write("NA01;")
-
         If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF600A)")
             Exit Sub
         End If
+
+        SerialPort1.Write("NA01;")
 
         If Mid(IDrtx, 1, 7) = "FTDX101" Or IDrtx = "FTDX10" Then
             SerialPort1.Write("RF04;")
@@ -482,12 +482,12 @@ Partial Public Class FrmCAT
     Private Sub RRF1200A()
         On Error Resume Next
 
-        SerialPort1.Write("NA00;")
-
         If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF1200A)")
             Exit Sub
         End If
+
+        SerialPort1.Write("NA00;")
 
         If Mid(IDrtx, 1, 7) = "FTDX101" Or IDrtx = "FTDX10" Then
             SerialPort1.Write("RF03;")
@@ -536,13 +536,13 @@ Partial Public Class FrmCAT
     Private Sub RRF3000A()
         On Error Resume Next
 
-        SerialPort1.Write("NA00;")
-
 
         If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF3000A)")
             Exit Sub
         End If
+
+        SerialPort1.Write("NA00;")
 
         If Mid(IDrtx, 1, 7) = "FTDX101" Or IDrtx = "FTDX10" Then
             SerialPort1.Write("RF02;")

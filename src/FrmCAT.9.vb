@@ -446,15 +446,14 @@ Partial Public Class FrmCAT
 
     Private Sub RRF300A()
         On Error Resume Next
-        ' The two narrowest widths send NA01 and the 1200 and 3000 widths send NA00.
-        SafeWrite("NA01;")
-
         If Not SerialPort1.IsOpen Or Button13.Text = "OFF" Then
 
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF300A)")
 
             Return
         End If
+        ' The two narrowest widths send NA01 and the 1200 and 3000 widths send NA00.
+        SafeWrite("NA01;")
 
         ' The RF command goes only to IDs starting with "FTDX101" or equal to "FTDX10".
         If Mid(IDrtx, 1, 7) = "FTDX101" Or IDrtx = "FTDX10" Then
@@ -494,13 +493,13 @@ Partial Public Class FrmCAT
 
     Private Sub RRF600A()
         On Error Resume Next
-        SafeWrite("NA01;")
         If Not SerialPort1.IsOpen Or Button13.Text = "OFF" Then
 
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF600A)")
 
             Return
         End If
+        SafeWrite("NA01;")
 
         If Mid(IDrtx, 1, 7) = "FTDX101" Or IDrtx = "FTDX10" Then
             SafeWrite("RF04;")
@@ -538,13 +537,13 @@ Partial Public Class FrmCAT
 
     Private Sub RRF1200A()
         On Error Resume Next
-        SafeWrite("NA00;")
         If Not SerialPort1.IsOpen Or Button13.Text = "OFF" Then
 
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF1200A)")
 
             Return
         End If
+        SafeWrite("NA00;")
 
         If Mid(IDrtx, 1, 7) = "FTDX101" Or IDrtx = "FTDX10" Then
             SafeWrite("RF03;")
@@ -604,13 +603,13 @@ Partial Public Class FrmCAT
 
     Private Sub RRF3000A()
         On Error Resume Next
-        SafeWrite("NA00;")
         If Not SerialPort1.IsOpen Or Button13.Text = "OFF" Then
 
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF3000A)")
 
             Return
         End If
+        SafeWrite("NA00;")
 
         If Mid(IDrtx, 1, 7) = "FTDX101" Or IDrtx = "FTDX10" Then
             SafeWrite("RF02;")
