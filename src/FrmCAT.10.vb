@@ -33,13 +33,11 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
 
-        ' NA00; is written before the port check, so it goes out even when the check then exits.
-        SafeWrite("NA00;")
-
         If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF12000A)")
             Exit Sub
         End If
+        SafeWrite("NA00;")
         ' A seven-character prefix covers every name that starts with FTDX101, while FTDX10 must
         ' match exactly. RF01 is sent only to these models.
         If Mid$(IDrtx, 1, 7) = "FTDX101" Or IDrtx = "FTDX10" Then

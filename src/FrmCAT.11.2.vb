@@ -8,11 +8,11 @@ Partial Public Class FrmCAT
     ''' </summary>
     Private Sub RRF12000A()
         On Error Resume Next
-        SerialPort1.Write("NA00;")
         If SerialPort1.IsOpen = False Or (Button13.Text = "OFF") Then
             MsgBox("PLEASE OPEN CAT RADIO COM (Ref:RRF12000A)")
             Exit Sub
         End If
+        SerialPort1.Write("NA00;")
         ' A Mid prefix test matches any ID that starts with FTDX101, but FTDX10 must match
         ' exactly.
         If (Mid(IDrtx, 1, 7) = "FTDX101") Or (IDrtx = "FTDX10") Then SerialPort1.Write("RF01;")
