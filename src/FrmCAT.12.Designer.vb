@@ -78,7 +78,7 @@ Partial Public Class FrmCAT
         '
         'Label286
         '
-        Me.Label286.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(CatGapMs, Byte), Integer), CType(CType(CatGapMs, Byte), Integer))
+        Me.Label286.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(100, Byte), Integer), CType(CType(100, Byte), Integer))
         Me.Label286.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label286.Location = New System.Drawing.Point(2, 126)
         Me.Label286.Name = "Label286"
