@@ -58,7 +58,8 @@ Partial Public Class FrmCAT
         End If
         ' Centre (60) is sent as +0000, matching the reset button.
         If z = "" Then z = "+"
-        ' Only two- and three-digit values are padded to four digits.
+        ' One-, two- and three-digit values are padded to four digits.
+        If Len(g1) = 1 Then g1 = "000" & g1
         If Len(g1) = 2 Then g1 = "00" & g1
         If Len(g1) = 3 Then g1 = "0" & g1
         ' This prefix check matches both FT991 and FT991A. Those models take one digit fewer
@@ -120,6 +121,7 @@ Partial Public Class FrmCAT
         End If
         If z = "" Then z = "+"
         If Len(g1) = 2 Then g1 = "00" & g1
+        If Len(g1) = 1 Then g1 = "000" & g1
         If Len(g1) = 3 Then g1 = "0" & g1
         g1 = "IS10" & z & g1
         SerialPort1.Write(g1 + ";")
