@@ -2,7 +2,7 @@ Partial Public Class FrmCAT
     Inherits System.Windows.Forms.Form
 
     Private Sub AutoAntenna()
-        ' Any runtime error, including a failed serial write, is skipped over. The lines after it
+        ' Any runtime error in this routine is skipped over. The lines after it
         ' still run, so the labels can change even when the radio did not.
         On Error Resume Next
         Dim Frequenza As String = ("")
@@ -151,7 +151,7 @@ Partial Public Class FrmCAT
         End Select
     End Sub
     Private Sub SelectAntenna(SelectAntenna As String, BandaAntenna As String)
-        On Error Resume Next
+        On Error GoTo ErrSelectAntenna
         If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then Exit Sub
         ' These models are skipped entirely, so no AN command is ever written for them.
         If IDrtx = "FT991" Or IDrtx = "FT991A" Or IDrtx = "FTDX10" Or IDrtx = "FT710" Or IDrtx = "FTX1" Then Exit Sub
@@ -251,6 +251,7 @@ Partial Public Class FrmCAT
                 End If
                 NumeroAntennaUguale = 3
         End Select
+ErrSelectAntenna:
     End Sub
     Private Sub BtAntSave_Click(sender As Object, e As EventArgs) Handles BtAntSave.Click
         On Error Resume Next
