@@ -355,20 +355,19 @@ Partial Public Class FrmCAT
     End Sub
 
     ''' <summary>
-    ''' CheckedChanged fires for the button being cleared as well as the one being set. One change
-    ''' of selection therefore calls CambiaAPF twice, once with each button's number, because no
-    ''' Checked test filters them.
+    ''' CheckedChanged fires for the button being cleared as well as the one being set. Each
+    ''' handler therefore calls CambiaAPF only while its own button is checked.
     ''' </summary>
     Private Sub RbApf0_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RbApf0.CheckedChanged
-        CambiaAPF("0")
+        If RbApf0.Checked Then CambiaAPF("0")
     End Sub
 
     Private Sub RbApf1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RbApf1.CheckedChanged
-        CambiaAPF("1")
+        If RbApf1.Checked Then CambiaAPF("1")
     End Sub
 
     Private Sub RbApf2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RbApf2.CheckedChanged
-        CambiaAPF("2")
+        If RbApf2.Checked Then CambiaAPF("2")
     End Sub
 
     ''' <summary>
