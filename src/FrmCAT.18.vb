@@ -217,6 +217,7 @@ Partial Public Class FrmCAT
         End Select
 
         SafeWrite(temp & ";")
+        System.Threading.Thread.Sleep(CatGapMs)
         If Mid(IDrtx, 1, 5) = "FT991" Then
             SafeWrite(Mid(temp, 1, 5) & ";")
         Else
