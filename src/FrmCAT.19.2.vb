@@ -274,18 +274,21 @@ Partial Public Class FrmCAT
     End Sub
 
     ''' <summary>
-    ''' CheckedChanged fires for the button being unchecked as well as the one being checked. One
-    ''' switch therefore sends two APF commands, one of them with the old button's value.
+    ''' CheckedChanged fires for the button being unchecked as well as the one being checked. Only
+    ''' the button that becomes checked sends its APF command.
     ''' </summary>
     Private Sub RbApf0_CheckedChanged(sender As Object, e As EventArgs) Handles RbApf0.CheckedChanged
+        If RbApf0.Checked = False Then Exit Sub
         CambiaAPF("0")
     End Sub
 
     Private Sub RbApf1_CheckedChanged(sender As Object, e As EventArgs) Handles RbApf1.CheckedChanged
+        If RbApf1.Checked = False Then Exit Sub
         CambiaAPF("1")
     End Sub
 
     Private Sub RbApf2_CheckedChanged(sender As Object, e As EventArgs) Handles RbApf2.CheckedChanged
+        If RbApf2.Checked = False Then Exit Sub
         CambiaAPF("2")
     End Sub
 
