@@ -49,9 +49,9 @@ Partial Public Class FrmCAT
             ' characters for FT991 and FT991A (e.g. "EX119"), the first 8 for the rest (e.g.
             ' "EX030303"). The prefix test matches both FT991 names.
             If Mid(IDrtx, 1, 5) = "FT991" Then
-                SerialPort1.Write(Mid(y, 1, 5))
+                SerialPort1.Write(Mid(y, 1, 5) & ";")
             Else
-                SerialPort1.Write(Mid(y, 1, 8))
+                SerialPort1.Write(Mid(y, 1, 8) & ";")
             End If
             ' Lets the form handle queued messages, so scroll events that arrived during the pause
             ' run now, each sending its own command.
@@ -91,9 +91,9 @@ Partial Public Class FrmCAT
             SerialPort1.Write(y & ";")
             Threading.Thread.Sleep(100)
             If Mid(IDrtx, 1, 5) = "FT991" Then
-                SerialPort1.Write(Mid(y, 1, 5))
+                SerialPort1.Write(Mid(y, 1, 5) & ";")
             Else
-                SerialPort1.Write(Mid(y, 1, 8))
+                SerialPort1.Write(Mid(y, 1, 8) & ";")
             End If
             Application.DoEvents()
         End If
@@ -124,9 +124,9 @@ Partial Public Class FrmCAT
             SerialPort1.Write(y & ";")
             Threading.Thread.Sleep(100)
             If Mid(IDrtx, 1, 5) = "FT991" Then
-                SerialPort1.Write(Mid(y, 1, 5))
+                SerialPort1.Write(Mid(y, 1, 5) & ";")
             Else
-                SerialPort1.Write(Mid(y, 1, 8))
+                SerialPort1.Write(Mid(y, 1, 8) & ";")
             End If
             Application.DoEvents()
         End If
@@ -167,9 +167,9 @@ Partial Public Class FrmCAT
                 SerialPort1.Write(y & ";")
                 Threading.Thread.Sleep(100)
                 If Mid(IDrtx, 1, 5) = "FT991" Then
-                    SerialPort1.Write(Mid(y, 1, 5))
+                    SerialPort1.Write(Mid(y, 1, 5) & ";")
                 Else
-                    SerialPort1.Write(Mid(y, 1, 8))
+                    SerialPort1.Write(Mid(y, 1, 8) & ";")
                 End If
                 Application.DoEvents()
             End If
@@ -210,9 +210,9 @@ Partial Public Class FrmCAT
                 SerialPort1.Write(y & ";")
                 Threading.Thread.Sleep(100)
                 If Mid(IDrtx, 1, 5) = "FT991" Then
-                    SerialPort1.Write(Mid(y, 1, 5))
+                    SerialPort1.Write(Mid(y, 1, 5) & ";")
                 Else
-                    SerialPort1.Write(Mid(y, 1, 8))
+                    SerialPort1.Write(Mid(y, 1, 8) & ";")
                 End If
                 Application.DoEvents()
             End If
@@ -247,9 +247,9 @@ Partial Public Class FrmCAT
                 ' This handler sends the code-only text straight after the full command, with no
                 ' pause.
                 If Mid(IDrtx, 1, 5) = "FT991" Then
-                    SerialPort1.Write(Mid(y, 1, 5))
+                    SerialPort1.Write(Mid(y, 1, 5) & ";")
                 Else
-                    SerialPort1.Write(Mid(y, 1, 8))
+                    SerialPort1.Write(Mid(y, 1, 8) & ";")
                 End If
                 Application.DoEvents()
             End If
@@ -289,9 +289,9 @@ Partial Public Class FrmCAT
                 SerialPort1.Write(y & ";")
                 Threading.Thread.Sleep(100)
                 If Mid(IDrtx, 1, 5) = "FT991" Then
-                    SerialPort1.Write(Mid(y, 1, 5))
+                    SerialPort1.Write(Mid(y, 1, 5) & ";")
                 Else
-                    SerialPort1.Write(Mid(y, 1, 8))
+                    SerialPort1.Write(Mid(y, 1, 8) & ";")
                 End If
                 Application.DoEvents()
             End If
