@@ -259,6 +259,7 @@ Partial Public Class FrmCAT
     End Sub
 
     Private Sub RadioButton5_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton5.CheckedChanged
+        If RadioButton5.Checked = False Then Exit Sub
         If IDrtx = "FT991" Or IDrtx = "FT991A" Or IDrtx = "FT710" Or IDrtx = "FTDX10" Or IDrtx = "FTX1" Then
             MsgBox("NOT FOR FT991 FT991A FT710 FTDX10 FTX1")
             ' On unsupported models the selection is forced back to RadioButton5.
@@ -269,6 +270,7 @@ Partial Public Class FrmCAT
     End Sub
 
     Private Sub RadioButton6_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton6.CheckedChanged
+        If RadioButton6.Checked = False Then Exit Sub
         If IDrtx = "FT991" Or IDrtx = "FT991A" Or IDrtx = "FT710" Or IDrtx = "FTX1" Or IDrtx = "FTDX10" Then
             MsgBox("NOT FOR FT991 FT991A FT710 FTDX10 FTX1")
             ' On unsupported models the selection returns to RadioButton5, not to this button.
@@ -279,6 +281,7 @@ Partial Public Class FrmCAT
     End Sub
 
     Private Sub RadioButton7_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton7.CheckedChanged
+        If RadioButton7.Checked = False Then Exit Sub
 
         ' FTX1 uses the 0304 group and FTDX10/FT710 the 030301x codes. Every other model,
         ' including an unrecognised one, gets the 030302x codes.
@@ -298,6 +301,7 @@ Partial Public Class FrmCAT
     End Sub
 
     Private Sub RadioButton8_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton8.CheckedChanged
+        If RadioButton8.Checked = False Then Exit Sub
 
         Select Case IDrtx
             Case "FT991", "FT991A"
@@ -315,6 +319,7 @@ Partial Public Class FrmCAT
     End Sub
 
     Private Sub RadioButton9_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton9.CheckedChanged
+        If RadioButton9.Checked = False Then Exit Sub
         Select Case IDrtx
             Case "FT991", "FT991A"
                 MsgBox("NOT AVAILABLE FOR FT991/991A")
