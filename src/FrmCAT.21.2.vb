@@ -57,9 +57,9 @@ cat33f:
         ' This matches both FT991 and FT991A. Their menu numbers have three digits, so the query
         ' is "EXnnn" (5 chars). The other models use six digits, "EXnnnnnn" (8 chars).
         If Mid(IDrtx, 1, 5) = "FT991" Then
-            SerialPort1.Write(Mid(y, 1, 5))
+            SerialPort1.Write(Mid(y, 1, 5) + ";")
         Else
-          SerialPort1.Write(Mid(y, 1, 8))
+          SerialPort1.Write(Mid(y, 1, 8) + ";")
         End If
 
 
@@ -115,9 +115,9 @@ cat36f:
         SerialPort1.Write(y + ";")
         Thread.Sleep(100)
         If Mid(IDrtx, 1, 5) = "FT991" Then
-            SerialPort1.Write(Mid(y, 1, 5))
+            SerialPort1.Write(Mid(y, 1, 5) + ";")
         Else
-            SerialPort1.Write(Mid(y, 1, 8))
+            SerialPort1.Write(Mid(y, 1, 8) + ";")
         End If
 
         Application.DoEvents()
@@ -167,9 +167,9 @@ cat39f:
         SerialPort1.Write(y + ";")
         Thread.Sleep(100)
         If Mid(IDrtx, 1, 5) = "FT991" Then
-            SerialPort1.Write(Mid(y, 1, 5))
+            SerialPort1.Write(Mid(y, 1, 5) + ";")
         Else
-            SerialPort1.Write(Mid(y, 1, 8))
+            SerialPort1.Write(Mid(y, 1, 8) + ";")
         End If
 
         Application.DoEvents()
@@ -218,9 +218,9 @@ cat31f:
         SerialPort1.Write(y + ";")
         Thread.Sleep(100)
         If Mid(IDrtx, 1, 5) = "FT991" Then
-            SerialPort1.Write(Mid(y, 1, 5))
+            SerialPort1.Write(Mid(y, 1, 5) + ";")
         Else
-            SerialPort1.Write(Mid(y, 1, 8))
+            SerialPort1.Write(Mid(y, 1, 8) + ";")
         End If
 
         Application.DoEvents()
@@ -260,9 +260,9 @@ cat32f:
         SerialPort1.Write(y + ";")
         Thread.Sleep(100)
         If Mid(IDrtx, 1, 5) = "FT991" Then
-            SerialPort1.Write(Mid(y, 1, 5))
+            SerialPort1.Write(Mid(y, 1, 5) + ";")
         Else
-            SerialPort1.Write(Mid(y, 1, 8))
+            SerialPort1.Write(Mid(y, 1, 8) + ";")
         End If
 
         Application.DoEvents()
@@ -303,9 +303,9 @@ cat32f:
         SerialPort1.Write(y + ";")
         Thread.Sleep(100)
         If Mid(IDrtx, 1, 5) = "FT991" Then
-            SerialPort1.Write(Mid(y, 1, 5))
+            SerialPort1.Write(Mid(y, 1, 5) + ";")
         Else
-            SerialPort1.Write(Mid(y, 1, 8))
+            SerialPort1.Write(Mid(y, 1, 8) + ";")
         End If
 
         Application.DoEvents()
@@ -337,9 +337,9 @@ cat32f:
         SerialPort1.Write(y + ";")
         Thread.Sleep(100)
         If Mid(IDrtx, 1, 5) = "FT991" Then
-            SerialPort1.Write(Mid(y, 1, 5))
+            SerialPort1.Write(Mid(y, 1, 5) + ";")
         Else
-            SerialPort1.Write(Mid(y, 1, 8))
+            SerialPort1.Write(Mid(y, 1, 8) + ";")
         End If
 
         Application.DoEvents()
