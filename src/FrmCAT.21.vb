@@ -149,7 +149,10 @@ Partial Public Class FrmCAT
 
     Private Sub KeyerESC()
         On Error Resume Next
-        If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then MsgBox("PLEASE OPEN CAT RADIO COM (Ref:EscKey)") : ChkRPT.Checked = False : Exit Sub
+        If SerialPort1.IsOpen = False Or Button13.Text = "OFF" Then
+            If ChkRPT.Checked = True Then MsgBox("PLEASE OPEN CAT RADIO COM (Ref:EscKey)")
+            ChkRPT.Checked = False : Exit Sub
+        End If
         ' Starts the timer and sends once right away, so the first message doesn't wait a full
         ' interval.
         If ChkRPT.Checked = True Then
