@@ -324,6 +324,7 @@ Partial Public Class FrmCAT
             Else
 
                 SafeWrite("ST1;")
+                Button170.ForeColor = Color.Red
 
             End If
 
