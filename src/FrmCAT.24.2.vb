@@ -289,6 +289,7 @@ Partial Public Class FrmCAT
             If Button170.ForeColor = Color.Red Then
             Else
                 SerialPort1.Write("ST1;")
+                Button170.ForeColor = Color.Red
 
             End If
 
