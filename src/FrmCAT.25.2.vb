@@ -231,11 +231,11 @@ FINE:
         End If
 
         ' The text is trimmed but not checked for length. An empty box sends KM1;.
+        Err.Clear()
         SerialPort1.Write("KM1" & Trim(TxtKM1.Text) & ";")
 
-        ' Shown once the write is issued. No reply is read, and a failed write is skipped
-        ' silently.
-        MsgBox("MEM KEYER 1 SAVED")
+        ' Shown only when the write raised no error. No reply is read.
+        If Err.Number = 0 Then MsgBox("MEM KEYER 1 SAVED")
 
     End Sub
 
