@@ -20,6 +20,7 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
         FrmMacro.Close()
+        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE7", "", 0)
         If Trim(Stato) = "" Then
@@ -39,6 +40,7 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
         FrmMacro.Close()
+        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE8", "", 0)
         If Trim(Stato) = "" Then
@@ -56,6 +58,7 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
         FrmMacro.Close()
+        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE9", "", 0)
         If Trim(Stato) = "" Then
@@ -73,6 +76,7 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
         FrmMacro.Close()
+        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE10", "", 0)
         If Trim(Stato) = "" Then
@@ -89,6 +93,7 @@ Partial Public Class FrmCAT
     Private Sub Label262_Click(sender As Object, e As EventArgs) Handles Label262.Click
         On Error Resume Next
         FrmMacro.Close()
+        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE11", "", 0)
         ' TextBox2 shows the raw stored title before the placeholder substitution.
@@ -106,6 +111,7 @@ Partial Public Class FrmCAT
     Private Sub Label263_Click(sender As Object, e As EventArgs) Handles Label263.Click
         On Error Resume Next
         FrmMacro.Close()
+        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE12", "", 0)
         TextBox2.Text = Stato
