@@ -21,8 +21,8 @@ Partial Public Class FrmCAT
     ''' </summary>
     Public Sub MonitorSPEED()
         On Error Resume Next
-        ' A red Button32 selects the SS0 prefix. Otherwise the SS1 prefix is used when Button33 is
-        ' red or the model ID starts with FTDX101.
+        ' A red Button32 selects the SS0 prefix. Otherwise the SS1 prefix is used when the model
+        ' ID starts with FTDX101; other models take SS0, as in the span list.
         If Button32.ForeColor = Color.Red Then
             If IDspeed = 0 Then
                 SafeWrite("SS0010000;")
@@ -52,7 +52,7 @@ Partial Public Class FrmCAT
             End If
             '----------------------------
         Else
-            If Button33.ForeColor = Color.Red Or Mid(IDrtx, 1, 7) = "FTDX101" Then
+            If Mid(IDrtx, 1, 7) = "FTDX101" Then
                 If IDspeed = 0 Then
                     SafeWrite("SS1010000;")
                     IDspeed = 1
@@ -81,8 +81,8 @@ Partial Public Class FrmCAT
                 End If
                 '-----------------------
             Else
-                ' This branch is reached only when Button33 is not red and the model is not an
-                ' FTDX101, so the SS0 prefix is used.
+                ' This branch is reached only when the model is not an FTDX101, so the SS0 prefix
+                ' is used.
                 If Button33.ForeColor = Color.Red Or Mid(IDrtx, 1, 7) <> "FTDX101" Then
                     If IDspeed = 0 Then
                         SafeWrite("SS0010000;")

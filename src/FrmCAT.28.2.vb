@@ -277,9 +277,9 @@ Partial Public Class FrmCAT
                 End If
             End If
         Else
-            ' Because of the Or, an FTDX101 model always takes the SS1 commands when Button32 is
-            ' not red, whatever Button33 shows.
-            If Button33.ForeColor = Color.Red Or Mid(IDrtx, 1, 7) = "FTDX101" Then
+            ' Only an FTDX101 model takes the SS1 commands when Button32 is not red, whatever
+            ' Button33 shows. Other models take SS0 below, as in the span list.
+            If Mid(IDrtx, 1, 7) = "FTDX101" Then
 
                 If IDspeed = 0 Then
                     SerialPort1.Write("SS1010000;")
