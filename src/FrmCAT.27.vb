@@ -34,14 +34,13 @@ Partial Public Class FrmCAT
         Else
             Dim PercentualeRit As String = ""
             Dim ComandoRit As String = ""
-            ' Value/2 gives half-unit steps, and the Double result is turned into text: a bar
-            ' value of 25 gives "12.5" and -7 gives "-3.5".
-            PercentualeRit = HScrollBar48.Value / 2
+            ' Value/2 gives half-unit steps, and the Double result is turned into text with a "."
+            ' whatever the system's culture: a bar value of 25 gives "12.5" and -7 gives "-3.5".
+            PercentualeRit = (HScrollBar48.Value / 2).ToString(System.Globalization.CultureInfo.InvariantCulture)
             PercentualeRit = PercentualeRit.ToString
 
             ' This checks the second-to-last character for the decimal point, so whole values get
-            ' ".0" added, e.g. "-3" becomes "-3.0". It relies on the conversion producing "." as
-            ' the separator.
+            ' ".0" added, e.g. "-3" becomes "-3.0".
             If Len(PercentualeRit) < 2 OrElse Mid(PercentualeRit, Len(PercentualeRit) - 1, 1) <> "." Then PercentualeRit = PercentualeRit & ".0"
 
             ' Non-negative values get an explicit "+", so every SS command carries a sign.

@@ -249,8 +249,8 @@ Partial Public Class FrmCAT
     Public Sub SaveSettings2()
         On Error Resume Next
         ' Leggi e salva  valori direttamente in My.Settings
-        Dim deviceValue As String = If(ComboBoxSources.SelectedIndex = 0, "", ComboBoxSources.SelectedIndex.ToString)
-        Dim resolutionValue As String = If(ComboBoxModes.SelectedIndex = 0, "", ComboBoxModes.SelectedIndex.ToString())
+        Dim deviceValue As String = If(ComboBoxSources.SelectedIndex < 0, "", ComboBoxSources.SelectedIndex.ToString)
+        Dim resolutionValue As String = If(ComboBoxModes.SelectedIndex < 0, "", ComboBoxModes.SelectedIndex.ToString())
         Dim inputValue As String = TextBox1.Text
 
         ' Salva solo se il valore non  vuoto
@@ -477,7 +477,7 @@ Partial Public Class FrmCAT
         Dim tempB As String = ""
         ' The bar counts half steps and becomes a signed level with one decimal: 7 gives +03.5, 10
         ' gives +05.0, -7 gives -03.5 and 30 gives +15.0.
-        tempA = HScrollBar48.Value / 2
+        tempA = (HScrollBar48.Value / 2).ToString(System.Globalization.CultureInfo.InvariantCulture)
         tempA = tempA.ToString
         ' A whole number has no decimal point, so ".0" is added; a value like 3.5 already has the
         ' point as its second-to-last character.
