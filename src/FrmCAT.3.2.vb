@@ -10,8 +10,10 @@ Partial Public Class FrmCAT
 
     Public Sub ControlloPTT()
         Try
-            SerialPort4.PortName = CmbPortPTT.Text
-            If Not SerialPort4.IsOpen = True Then SerialPort4.Open()
+            If Not SerialPort4.IsOpen = True Then
+                SerialPort4.PortName = CmbPortPTT.Text
+                SerialPort4.Open()
+            End If
         Catch ex As Exception
             MsgBox("ERROR opening PTT COM port: " + CmbPortPTT.Text)
             Exit Sub
