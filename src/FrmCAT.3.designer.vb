@@ -931,7 +931,7 @@ Partial Class FrmCAT
         Me.Label91.BackColor = System.Drawing.Color.CornflowerBlue
         Me.Label91.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label91.ForeColor = System.Drawing.Color.White
-        Me.Label91.Location = New System.Drawing.Point(TxLeadMs, 138)
+        Me.Label91.Location = New System.Drawing.Point(200, 138)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(3, 12)
         Me.Label91.TabIndex = 421
