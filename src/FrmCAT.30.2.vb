@@ -271,8 +271,13 @@ Partial Public Class FrmCAT
             Exit Sub
         End If
         Dim TX1 As String = CStr(MacroTxt)
-        ' If this write fails, On Error Resume Next skips it and RichiestaComandi still runs.
+        ' If this write fails, the error is reported and RichiestaComandi is not run.
+        Err.Clear()
         SerialPort1.Write(TX1)
+        If Err.Number <> 0 Then
+            MsgBox("MACRO NOT SENT (Ref:Macro)")
+            Exit Sub
+        End If
         Call RichiestaComandi()
 
     End Sub
