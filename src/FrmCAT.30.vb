@@ -163,8 +163,6 @@ Partial Public Class FrmCAT
                 ' The CAT start command is sent before PTT is keyed.
                 InviaCATLista(catStart)
             End If
-            ' ---- KEY=1 (ptt/tx=1) ----
-            SetPTT(True)
 
             ' ---- Create TX player on the REAL output ----
             audioReader = New WaveFileReader(New MemoryStream(bytes, False))
@@ -197,6 +195,9 @@ Partial Public Class FrmCAT
                     End Try
                 End If
             End If
+
+            ' ---- KEY=1 (ptt/tx=1) ----
+            SetPTT(True)
 
             ' Compute duration
             txTotalSecs = audioReader.TotalTime.TotalSeconds
@@ -276,9 +277,10 @@ Partial Public Class FrmCAT
                 If RadioButtonRtsPTT.Checked Then SerialPort4.RtsEnable = pttValue
                 If RadioButtonDtrPTT.Checked Then SerialPort4.DtrEnable = pttValue
             Catch ex As Exception
-                ' A COM failure is only printed, so the TX sequence continues without hardware
-                ' PTT.
+                ' A COM failure is printed. When keying, it is passed on so the TX sequence
+                ' stops instead of continuing without hardware PTT.
                 Debug.Print("Errore SetPTT su COM: " & ex.Message)
+                If isTx Then Throw
             End Try
         End If
 
@@ -913,7 +915,7 @@ Partial Public Class FrmCAT
 
         ' ---- 0.1) HOTKEY autorepeat filter: if the same key is already
         ' held down (sets heldKey in keydown, reset on keyup), ignore repeats.
-        If key = heldKey Then Return True
+        If key = heldKey AndAlso (msg.LParam.ToInt64() And &H40000000L) <> 0 Then Return True
 
         ' ---- 1) REC / PLAY / PLAY TX / LOAD / SAVE shortcuts (F1..F5, Escape) ----
         If ChkRecPlaySave.Checked Then
