@@ -68,9 +68,9 @@ Partial Public Class FrmCAT
             If SerialPort4.IsOpen Then SerialPort4.Close()
             SerialPort4.PortName = CmbPortPTT.Text
             SerialPort4.Open()
-            ' Set after Open so the chosen line takes its state on the newly opened port.
-            SerialPort4.RtsEnable = RadioButtonRtsPTT.Checked
-            SerialPort4.DtrEnable = RadioButtonDtrPTT.Checked
+            ' Set after Open so both lines start released on the newly opened port.
+            SerialPort4.RtsEnable = False
+            SerialPort4.DtrEnable = False
         Catch ex As Exception
             MsgBox("Error opening COM port " & SerialPort4.PortName & ": " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
