@@ -121,15 +121,16 @@ Partial Public Class FrmCAT
                     End Using
                 Else
                     ' WAV/altro: read bytes as is
-                    recordedBytes = File.ReadAllBytes(ofd.FileName)
+                    Dim wavBytes As Byte() = File.ReadAllBytes(ofd.FileName)
                     ' Duration used for the info message
-                    Using ms As New MemoryStream(recordedBytes, False)
+                    Using ms As New MemoryStream(wavBytes, False)
                         ' Parsing the bytes as WAV gives the duration, and a file that is not a
                         ' valid WAV throws here into the catch below.
                         Using r As New WaveFileReader(ms)
                             durationSeconds = r.TotalTime.TotalSeconds
                         End Using
                     End Using
+                    recordedBytes = wavBytes
                 End If
 
                 MsgBox("Loaded: " & Path.GetFileName(ofd.FileName) &
