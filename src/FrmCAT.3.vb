@@ -28,6 +28,8 @@ Partial Public Class FrmCAT
         ' Invia il comando PS0; che spegne la radio yAESU F EVITA LO SPEGNIMENTO COATTO
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         On Error Resume Next
+        Timer1.Stop()
+        Timer2.Stop()
 
         LblDMP.Text = "TIMER OFF"
         Application.DoEvents()

@@ -198,8 +198,9 @@ Partial Public Class FrmCAT
         Dim cmd1 As String
         MenuEX = 0
         Timer1.Start()
-        ' FT991 models go to MENU991, and FTDX10/FT710 only get a message. In both cases Timer1 is
-        ' running again, while Timer2 stays stopped.
+        Timer2.Start()
+        ' FT991 models go to MENU991, and FTDX10/FT710 only get a message. In both cases Timer1 and
+        ' Timer2 are running again.
         If Mid(IDrtx, 1, 5) = "FT991" Then
             MENU991()
             Exit Sub
@@ -414,6 +415,8 @@ Prossimo:
     Private Sub Spegni()
 
         On Error Resume Next
+        Timer1.Stop()
+        Timer2.Stop()
         LblDMP.Text = "TIMER OFF"
         My.Application.DoEvents()
         Button6.ForeColor = Color.Black

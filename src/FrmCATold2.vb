@@ -357,13 +357,14 @@ Partial Public Class FrmCAT
         Button3.Enabled = False
         Timer1.Stop()
         Timer2.Stop()
-        ' Timer1 runs again before the model checks, so the FT991 and FTDX10/FT710 exits leave
-        ' polling active.
+        ' Timer1 and Timer2 run again before the model checks, so the FT991 and FTDX10/FT710 exits
+        ' leave polling active.
         MenuEX = 1
         xxMnu = "EX"
         RichTextBox1.Text = "MENU CAT EX CMD:" & Chr(13) & Chr(10) & Chr(13) & Chr(10)                'Reset testo menu FTdx101 (CAT EX code)
         MenuEX = 0
         Timer1.Start()
+        Timer2.Start()
 
         If Mid(IDrtx, 1, 5) = "FT991" Then
             MENU991()
