@@ -192,10 +192,10 @@ Partial Public Class FrmCAT
     Public Sub SaveSettings2()
         On Error Resume Next
 
-        ' Index 0 is turned into an empty string, so the stored value is kept rather than
+        ' No selection (-1) is turned into an empty string, so the stored value is kept rather than
         ' overwritten.
-        Dim SelectedDevice As String = If(ComboBoxSources.SelectedIndex = 0, "", ComboBoxSources.SelectedIndex.ToString())
-        Dim selectedResolution As String = If(ComboBoxModes.SelectedIndex = 0, "", ComboBoxModes.SelectedIndex.ToString())
+        Dim SelectedDevice As String = If(ComboBoxSources.SelectedIndex < 0, "", ComboBoxSources.SelectedIndex.ToString())
+        Dim selectedResolution As String = If(ComboBoxModes.SelectedIndex < 0, "", ComboBoxModes.SelectedIndex.ToString())
         Dim selectedInput As String = TextBox1.Text  ' Leggi il valore del TextBox1
 
         If Not String.IsNullOrEmpty(SelectedDevice) Then
@@ -402,7 +402,7 @@ Partial Public Class FrmCAT
                 BTtxA.BackColor = Color.Gainsboro
                 BTtxB.BackColor = Color.Red
                 Button170.ForeColor = Color.Red
-                MAINSUBWiFi = 0
+                MAINSUBWiFi = 1
 
             Else
                 If Mid(IDrtx, 1, 5) = "FT710" Then
