@@ -86,9 +86,10 @@ Partial Public Class FrmCAT
         ChkPolling.Checked = ReadINI
         ReadINI = IniRead(AppPath2 & "\fileini.ini", "Polling", "TxtPollingMS", "", False)
         TxtPollingMS.Text = ReadINI
-        ' The stored text is used for both Timer1 and Timer5 whenever it is not blank. A blank
-        ' value writes 400 back to the box and uses 400 ms for both.
-        If Val(TxtPollingMS.Text) > 100 Or Trim(TxtPollingMS.Text) <> "" Then
+        ' The stored value is used for both Timer1 and Timer5 when it is at least 100, the minimum
+        ' the box accepts. A lower, blank or non-numeric value writes 400 back to the box and uses
+        ' 400 ms for both.
+        If Val(TxtPollingMS.Text) >= 100 And Trim(TxtPollingMS.Text) <> "" Then
             Timer1.Interval = Val(Trim(TxtPollingMS.Text))
             Timer5.Interval = Val(Trim(TxtPollingMS.Text))
         Else : TxtPollingMS.Text = "400"

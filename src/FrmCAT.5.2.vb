@@ -230,10 +230,9 @@ Partial Public Class FrmCAT
         strDisana = IniRead(AppPath2 & "\fileini.ini", "Polling", "TxtPollingMS", "", False)
         TxtPollingMS.Text = strDisana
 
-        ' Any value over 100 is also non-blank, so only a blank entry reaches the 400 ms default;
-        ' "50" gives 50 ms. Non-numeric text gives Val 0, which Interval rejects, and the
-        ' swallowed error leaves both timers unchanged.
-        If Val(TxtPollingMS.Text) > 100 Or Trim(TxtPollingMS.Text) <> "" Then
+        ' Only a value of at least 100, the minimum the box accepts, is used; a lower value, a
+        ' blank entry or non-numeric text reaches the 400 ms default.
+        If Val(TxtPollingMS.Text) >= 100 And Trim(TxtPollingMS.Text) <> "" Then
             Timer1.Interval = Val(Trim(TxtPollingMS.Text))
             Timer5.Interval = Val(Trim(TxtPollingMS.Text))
         Else
@@ -253,9 +252,9 @@ Partial Public Class FrmCAT
 
         strDisana = IniRead(AppPath2 & "\fileini.ini", "HTemperature", "HTemperature", "", False)
         ' An empty or non-numeric value makes this comparison raise. Execution resumes at the next
-        ' line, which shows the raw text, and SaveSettings later turns it into 38. Only 21 to 49
-        ' passes here, which is narrower than the 20 to 50 accepted when saving.
-        If strDisana Is Nothing OrElse strDisana <= 20 OrElse strDisana >= 50 Then strDisana = 38
+        ' line, which shows the raw text, and SaveSettings later turns it into 38. The same 20 to
+        ' 50 range accepted when saving passes here.
+        If strDisana Is Nothing OrElse strDisana < 20 OrElse strDisana > 50 Then strDisana = 38
         TextBox16.Text = Trim(strDisana)
 
         '' MACROS TEXT
