@@ -715,7 +715,7 @@ Partial Class FrmCAT
         ChkCatFreq.ForeColor = SystemColors.ActiveCaption
         ChkCatFreq.Location = New Point(4, 182)
         ChkCatFreq.Name = "ChkCatFreq"
-        ChkCatFreq.Size = New Size(CatGapMs, 17)
+        ChkCatFreq.Size = New Size(100, 17)
         ChkCatFreq.TabIndex = 257
         ChkCatFreq.Text = "TX freq. to CAT"
         ChkCatFreq.UseVisualStyleBackColor = True

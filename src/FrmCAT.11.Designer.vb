@@ -957,7 +957,7 @@ Partial Class FrmCAT
         Me.LblIpo.BackColor = System.Drawing.Color.Black
         Me.LblIpo.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblIpo.ForeColor = System.Drawing.Color.Azure
-        Me.LblIpo.Location = New System.Drawing.Point(22, CatGapMs)
+        Me.LblIpo.Location = New System.Drawing.Point(22, 100)
         Me.LblIpo.Name = "LblIpo"
         Me.LblIpo.Size = New System.Drawing.Size(21, 12)
         Me.LblIpo.TabIndex = 300
@@ -983,7 +983,7 @@ Partial Class FrmCAT
         Me.LblAgc.BackColor = System.Drawing.Color.Black
         Me.LblAgc.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblAgc.ForeColor = System.Drawing.Color.Azure
-        Me.LblAgc.Location = New System.Drawing.Point(79, CatGapMs)
+        Me.LblAgc.Location = New System.Drawing.Point(79, 100)
         Me.LblAgc.Name = "LblAgc"
         Me.LblAgc.Size = New System.Drawing.Size(26, 12)
         Me.LblAgc.TabIndex = 302
@@ -1067,7 +1067,7 @@ Partial Class FrmCAT
         Me.LblClarRxMain.BackColor = System.Drawing.Color.Black
         Me.LblClarRxMain.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblClarRxMain.ForeColor = System.Drawing.Color.Azure
-        Me.LblClarRxMain.Location = New System.Drawing.Point(142, CatGapMs)
+        Me.LblClarRxMain.Location = New System.Drawing.Point(142, 100)
         Me.LblClarRxMain.Name = "LblClarRxMain"
         Me.LblClarRxMain.Size = New System.Drawing.Size(46, 12)
         Me.LblClarRxMain.TabIndex = 491
@@ -1093,7 +1093,7 @@ Partial Class FrmCAT
         Me.Label246.BackColor = System.Drawing.Color.Black
         Me.Label246.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label246.ForeColor = System.Drawing.Color.Azure
-        Me.Label246.Location = New System.Drawing.Point(230, CatGapMs)
+        Me.Label246.Location = New System.Drawing.Point(230, 100)
         Me.Label246.Name = "Label246"
         Me.Label246.Size = New System.Drawing.Size(24, 12)
         Me.Label246.TabIndex = 493

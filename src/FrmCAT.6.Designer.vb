@@ -524,7 +524,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar8.Maximum = 15
         Me.HScrollBar8.Minimum = 1
         Me.HScrollBar8.Name = "HScrollBar8"
-        Me.HScrollBar8.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar8.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar8.TabIndex = 270
         Me.HScrollBar8.Value = 4
         '
@@ -557,7 +557,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar11.Location = New System.Drawing.Point(64, 235)
         Me.HScrollBar11.Maximum = 10
         Me.HScrollBar11.Name = "HScrollBar11"
-        Me.HScrollBar11.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar11.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar11.TabIndex = 266
         Me.HScrollBar11.Value = 4
         '
@@ -597,7 +597,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar12.Maximum = 320
         Me.HScrollBar12.Minimum = 1
         Me.HScrollBar12.Name = "HScrollBar12"
-        Me.HScrollBar12.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar12.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar12.TabIndex = 262
         Me.HScrollBar12.Value = 15
         '
@@ -637,7 +637,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar13.Maximum = 20
         Me.HScrollBar13.Minimum = -40
         Me.HScrollBar13.Name = "HScrollBar13"
-        Me.HScrollBar13.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar13.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar13.TabIndex = 259
         Me.HScrollBar13.Value = -15
         '
@@ -657,7 +657,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar14.Maximum = 11
         Me.HScrollBar14.Minimum = 1
         Me.HScrollBar14.Name = "HScrollBar14"
-        Me.HScrollBar14.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar14.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar14.TabIndex = 258
         Me.HScrollBar14.Value = 10
         '
@@ -688,7 +688,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar15.Maximum = 320
         Me.HScrollBar15.Minimum = 1
         Me.HScrollBar15.Name = "HScrollBar15"
-        Me.HScrollBar15.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar15.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar15.TabIndex = 254
         Me.HScrollBar15.Value = 32
         '
@@ -723,7 +723,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar7.Maximum = 15
         Me.HScrollBar7.Minimum = 1
         Me.HScrollBar7.Name = "HScrollBar7"
-        Me.HScrollBar7.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar7.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar7.TabIndex = 251
         Me.HScrollBar7.Value = 4
         '
@@ -753,10 +753,10 @@ Partial Public Class FrmCAT
         'HScrollBar3
         '
         Me.HScrollBar3.LargeChange = 1
-        Me.HScrollBar3.Location = New System.Drawing.Point(64, CatGapMs)
+        Me.HScrollBar3.Location = New System.Drawing.Point(64, 100)
         Me.HScrollBar3.Maximum = 10
         Me.HScrollBar3.Name = "HScrollBar3"
-        Me.HScrollBar3.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar3.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar3.TabIndex = 174
         Me.HScrollBar3.Value = 4
         '
@@ -796,7 +796,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar4.Maximum = 320
         Me.HScrollBar4.Minimum = 1
         Me.HScrollBar4.Name = "HScrollBar4"
-        Me.HScrollBar4.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar4.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar4.TabIndex = 170
         Me.HScrollBar4.Value = 15
         '
@@ -836,7 +836,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar5.Maximum = 20
         Me.HScrollBar5.Minimum = -40
         Me.HScrollBar5.Name = "HScrollBar5"
-        Me.HScrollBar5.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar5.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar5.TabIndex = 167
         Me.HScrollBar5.Value = -15
         '
@@ -856,7 +856,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar9.Maximum = 11
         Me.HScrollBar9.Minimum = 1
         Me.HScrollBar9.Name = "HScrollBar9"
-        Me.HScrollBar9.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar9.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar9.TabIndex = 166
         Me.HScrollBar9.Value = 10
         '
@@ -887,7 +887,7 @@ Partial Public Class FrmCAT
         Me.HScrollBar10.Maximum = 320
         Me.HScrollBar10.Minimum = 1
         Me.HScrollBar10.Name = "HScrollBar10"
-        Me.HScrollBar10.Size = New System.Drawing.Size(CatGapMs, 17)
+        Me.HScrollBar10.Size = New System.Drawing.Size(100, 17)
         Me.HScrollBar10.TabIndex = 162
         Me.HScrollBar10.Value = 32
         '

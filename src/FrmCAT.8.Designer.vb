@@ -35,24 +35,24 @@ Partial Class FrmCAT
         HScrVolTx.Size = New Size(130, 17)
         HScrVolTx.TabIndex = 52
         ToolTip2.SetToolTip(HScrVolTx, "TX output Volume")
-        HScrVolTx.Value = CatGapMs
+        HScrVolTx.Value = 100
         HScrVolMonitor.LargeChange = 1
         HScrVolMonitor.Location = New Point(323, 55)
         HScrVolMonitor.Name = "HScrVolMonitor"
         HScrVolMonitor.Size = New Size(130, 17)
         HScrVolMonitor.TabIndex = 51
         ToolTip2.SetToolTip(HScrVolMonitor, "Play Audio Monitor Volume")
-        HScrVolMonitor.Value = CatGapMs
+        HScrVolMonitor.Value = 100
         HScrVolInput.LargeChange = 1
         HScrVolInput.Location = New Point(323, 28)
         HScrVolInput.Name = "HScrVolInput"
         HScrVolInput.Size = New Size(130, 17)
         HScrVolInput.TabIndex = 50
         ToolTip2.SetToolTip(HScrVolInput, "RX Input Volume")
-        HScrVolInput.Value = CatGapMs
+        HScrVolInput.Value = 100
         ChkCATTx.AutoSize = True
         ChkCATTx.ForeColor = Color.DarkGray
-        ChkCATTx.Location = New Point(TxLeadMs, 183)
+        ChkCATTx.Location = New Point(200, 183)
         ChkCATTx.Name = "ChkCATTx"
         ChkCATTx.Size = New Size(195, 17)
         ChkCATTx.TabIndex = 49
@@ -69,7 +69,7 @@ Partial Class FrmCAT
         ChkPlayTxMonitor.UseVisualStyleBackColor = True
         ChkFH2.AutoSize = True
         ChkFH2.ForeColor = Color.DarkGray
-        ChkFH2.Location = New Point(TxLeadMs, 164)
+        ChkFH2.Location = New Point(200, 164)
         ChkFH2.Name = "ChkFH2"
         ChkFH2.Size = New Size(96, 17)
         ChkFH2.TabIndex = 45
@@ -256,7 +256,7 @@ Partial Class FrmCAT
         BtKeyF1.UseVisualStyleBackColor = False
         btnSave.BackColor = Color.FromArgb(CByte(224), CByte(224), CByte(224))
         btnSave.Font = New Font("Microsoft Sans Serif", 8.25F, FontStyle.Bold, GraphicsUnit.Point, CByte(0))
-        btnSave.ForeColor = Color.FromArgb(TxLeadMs, CatGapMs, 0)
+        btnSave.ForeColor = Color.FromArgb(200, 100, 0)
         btnSave.Location = New Point(418, 133)
         btnSave.Name = "btnSave"
         btnSave.Size = New Size(70, 25)
@@ -546,7 +546,7 @@ Partial Class FrmCAT
         Label259.BorderStyle = BorderStyle.FixedSingle
         Label259.Font = New Font("Microsoft Sans Serif", 8.25F, FontStyle.Regular, GraphicsUnit.Point, CByte(0))
         Label259.ForeColor = Color.Cyan
-        Label259.Location = New Point(296, CatGapMs)
+        Label259.Location = New Point(296, 100)
         Label259.Name = "Label259"
         Label259.Size = New Size(119, 15)
         Label259.TabIndex = 335

@@ -50,7 +50,7 @@ Partial Class FrmCAT
         '
         CWbt3.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         CWbt3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        CWbt3.Location = New System.Drawing.Point(428, CatGapMs)
+        CWbt3.Location = New System.Drawing.Point(428, 100)
         CWbt3.Name = "CWbt3"
         CWbt3.Size = New System.Drawing.Size(65, 23)
         CWbt3.TabIndex = 498
@@ -826,7 +826,7 @@ Partial Class FrmCAT
         HScrollBar33.Location = New System.Drawing.Point(351, 86)
         HScrollBar33.Maximum = 7
         HScrollBar33.Name = "HScrollBar33"
-        HScrollBar33.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar33.Size = New System.Drawing.Size(100, 17)
         HScrollBar33.TabIndex = 311
         '
         'HScrollBar34
@@ -836,7 +836,7 @@ Partial Class FrmCAT
         HScrollBar34.Maximum = 10
         HScrollBar34.Minimum = -20
         HScrollBar34.Name = "HScrollBar34"
-        HScrollBar34.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar34.Size = New System.Drawing.Size(100, 17)
         HScrollBar34.TabIndex = 310
         '
         'Label173
@@ -884,7 +884,7 @@ Partial Class FrmCAT
         HScrollBar35.Location = New System.Drawing.Point(351, 126)
         HScrollBar35.Maximum = 10
         HScrollBar35.Name = "HScrollBar35"
-        HScrollBar35.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar35.Size = New System.Drawing.Size(100, 17)
         HScrollBar35.TabIndex = 306
         HScrollBar35.Value = 1
         '
@@ -894,7 +894,7 @@ Partial Class FrmCAT
         HScrollBar36.Location = New System.Drawing.Point(351, 163)
         HScrollBar36.Maximum = 9
         HScrollBar36.Name = "HScrollBar36"
-        HScrollBar36.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar36.Size = New System.Drawing.Size(100, 17)
         HScrollBar36.TabIndex = 305
         '
         'HScrollBar37
@@ -904,7 +904,7 @@ Partial Class FrmCAT
         HScrollBar37.Maximum = 10
         HScrollBar37.Minimum = -20
         HScrollBar37.Name = "HScrollBar37"
-        HScrollBar37.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar37.Size = New System.Drawing.Size(100, 17)
         HScrollBar37.TabIndex = 304
         '
         'Label176
@@ -952,7 +952,7 @@ Partial Class FrmCAT
         HScrollBar38.Location = New System.Drawing.Point(351, 203)
         HScrollBar38.Maximum = 10
         HScrollBar38.Name = "HScrollBar38"
-        HScrollBar38.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar38.Size = New System.Drawing.Size(100, 17)
         HScrollBar38.TabIndex = 300
         HScrollBar38.Value = 1
         '
@@ -962,7 +962,7 @@ Partial Class FrmCAT
         HScrollBar39.Location = New System.Drawing.Point(351, 239)
         HScrollBar39.Maximum = 18
         HScrollBar39.Name = "HScrollBar39"
-        HScrollBar39.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar39.Size = New System.Drawing.Size(100, 17)
         HScrollBar39.TabIndex = 299
         '
         'HScrollBar40
@@ -972,7 +972,7 @@ Partial Class FrmCAT
         HScrollBar40.Maximum = 10
         HScrollBar40.Minimum = -20
         HScrollBar40.Name = "HScrollBar40"
-        HScrollBar40.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar40.Size = New System.Drawing.Size(100, 17)
         HScrollBar40.TabIndex = 298
         '
         'Label179
@@ -1020,7 +1020,7 @@ Partial Class FrmCAT
         HScrollBar41.Location = New System.Drawing.Point(351, 279)
         HScrollBar41.Maximum = 10
         HScrollBar41.Name = "HScrollBar41"
-        HScrollBar41.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar41.Size = New System.Drawing.Size(100, 17)
         HScrollBar41.TabIndex = 294
         HScrollBar41.Value = 1
         '
@@ -1030,7 +1030,7 @@ Partial Class FrmCAT
         HScrollBar30.Location = New System.Drawing.Point(76, 239)
         HScrollBar30.Maximum = 18
         HScrollBar30.Name = "HScrollBar30"
-        HScrollBar30.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar30.Size = New System.Drawing.Size(100, 17)
         HScrollBar30.TabIndex = 293
         '
         'HScrollBar31
@@ -1040,7 +1040,7 @@ Partial Class FrmCAT
         HScrollBar31.Maximum = 10
         HScrollBar31.Minimum = -20
         HScrollBar31.Name = "HScrollBar31"
-        HScrollBar31.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar31.Size = New System.Drawing.Size(100, 17)
         HScrollBar31.TabIndex = 292
         '
         'Label170
@@ -1088,7 +1088,7 @@ Partial Class FrmCAT
         HScrollBar32.Location = New System.Drawing.Point(76, 279)
         HScrollBar32.Maximum = 10
         HScrollBar32.Name = "HScrollBar32"
-        HScrollBar32.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar32.Size = New System.Drawing.Size(100, 17)
         HScrollBar32.TabIndex = 288
         HScrollBar32.Value = 1
         '
@@ -1098,7 +1098,7 @@ Partial Class FrmCAT
         HScrollBar27.Location = New System.Drawing.Point(76, 165)
         HScrollBar27.Maximum = 9
         HScrollBar27.Name = "HScrollBar27"
-        HScrollBar27.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar27.Size = New System.Drawing.Size(100, 17)
         HScrollBar27.TabIndex = 287
         '
         'HScrollBar28
@@ -1108,7 +1108,7 @@ Partial Class FrmCAT
         HScrollBar28.Maximum = 10
         HScrollBar28.Minimum = -20
         HScrollBar28.Name = "HScrollBar28"
-        HScrollBar28.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar28.Size = New System.Drawing.Size(100, 17)
         HScrollBar28.TabIndex = 286
         '
         'Label167
@@ -1156,7 +1156,7 @@ Partial Class FrmCAT
         HScrollBar29.Location = New System.Drawing.Point(76, 205)
         HScrollBar29.Maximum = 10
         HScrollBar29.Name = "HScrollBar29"
-        HScrollBar29.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar29.Size = New System.Drawing.Size(100, 17)
         HScrollBar29.TabIndex = 282
         HScrollBar29.Value = 1
         '
@@ -1166,7 +1166,7 @@ Partial Class FrmCAT
         HScrollBar26.Location = New System.Drawing.Point(76, 128)
         HScrollBar26.Maximum = 10
         HScrollBar26.Name = "HScrollBar26"
-        HScrollBar26.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar26.Size = New System.Drawing.Size(100, 17)
         HScrollBar26.TabIndex = 281
         HScrollBar26.Value = 1
         '
@@ -1177,7 +1177,7 @@ Partial Class FrmCAT
         HScrollBar25.Maximum = 10
         HScrollBar25.Minimum = -20
         HScrollBar25.Name = "HScrollBar25"
-        HScrollBar25.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar25.Size = New System.Drawing.Size(100, 17)
         HScrollBar25.TabIndex = 280
         '
         'Label166
@@ -1225,7 +1225,7 @@ Partial Class FrmCAT
         HScrollBar24.Location = New System.Drawing.Point(76, 88)
         HScrollBar24.Maximum = 7
         HScrollBar24.Name = "HScrollBar24"
-        HScrollBar24.Size = New System.Drawing.Size(CatGapMs, 17)
+        HScrollBar24.Size = New System.Drawing.Size(100, 17)
         HScrollBar24.TabIndex = 0
         '
         'Label300
