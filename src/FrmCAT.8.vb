@@ -612,10 +612,10 @@ Partial Public Class FrmCAT
 
         ' A terminating ";" is added only when it is missing, and the text is upper-cased, so "fa"
         ' is sent as "FA;".
-        If Mid(TxtCatTX.Text, Len(Trim(TxtCatTX.Text)), 1) = ";" Then
+        If Mid(Trim(TxtCatTX.Text), Len(Trim(TxtCatTX.Text)), 1) = ";" Then
             SafeWrite(UCase(Trim(TxtCatTX.Text)))
         Else
-            SafeWrite(UCase(Trim(TxtCatTX.Text & ";")))
+            SafeWrite(UCase(Trim(TxtCatTX.Text) & ";"))
         End If
 
     End Sub

@@ -544,10 +544,10 @@ Partial Public Class FrmCAT
 
         ' The text is trimmed and upper-cased before sending, and a closing semicolon is added
         ' when missing. For example, "fa" is sent as "FA;" and "FA;" is sent unchanged.
-        If Mid(TxtCatTX.Text, Len(Trim(TxtCatTX.Text)), 1) = ";" Then
+        If Mid(Trim(TxtCatTX.Text), Len(Trim(TxtCatTX.Text)), 1) = ";" Then
             SerialPort1.Write(UCase(Trim(TxtCatTX.Text)))
         Else
-            SerialPort1.Write(UCase(Trim(TxtCatTX.Text & ";")))
+            SerialPort1.Write(UCase(Trim(TxtCatTX.Text) & ";"))
         End If
     End Sub
 
