@@ -34,7 +34,7 @@ Partial Class FrmTune
         Me.BtnTune.Name = "BtnTune"
         Me.BtnTune.Size = New System.Drawing.Size(107, 44)
         Me.BtnTune.TabIndex = 0
-        Me.BtnTune.Text = "TUNE OFF"
+        Me.BtnTune.Text = "TUNE ON"
         Me.BtnTune.UseVisualStyleBackColor = True
         '
         'LblMode
