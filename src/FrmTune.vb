@@ -23,8 +23,14 @@ Public Class FrmTune
     End Sub
 
     Private Async Sub FrmTune_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Stop tuning and restore the previous settings
-        Await StopTuneAsync()
+        ' Stop tuning and restore the previous settings; the close is held until that has finished
+        If TuneActive Then
+            e.Cancel = True
+            Await StopTuneAsync()
+            TuneActive = False
+            Me.Close()
+            Return
+        End If
 
 
         'Remember the form location
@@ -93,13 +99,13 @@ Public Class FrmTune
         Await SetFastThenVerifyAsync(
             "MD" & MemSplit & MemMode & ";",
             "MD" & MemSplit & ";",
-            Function() MemMode,
+            Function() If(MemSplit = "0", frmCAT.LastMainMode, frmCAT.LastSubMode),
             MemMode
         )
         Await SetFastThenVerifyAsync(
             "PC" & MemPower & ";",
             "PC;",
-            Function() MemPower,
+            Function() frmCAT.LastPower,
             MemPower
         )
         ' Tuning is marked off only after both restores have finished.
