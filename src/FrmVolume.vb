@@ -23,12 +23,14 @@ Public Class FrmVolume
             audioDevicesPlayback.Add(device)
             cboPlaybackDevices.Items.Add(device.FriendlyName)
         Next
+        enumerator.Dispose()
         Dim enumeratorRecording = New MMDeviceEnumerator()
         Dim devicesRecording = enumeratorRecording.EnumerateAudioEndPoints(DataFlow.Capture, DeviceState.Active)
         For Each device As MMDevice In devicesRecording
             audioDevicesRecording.Add(device)
             cboRecordingDevices.Items.Add(device.FriendlyName)
         Next
+        enumeratorRecording.Dispose()
 
         ' Imposta gli indici iniziali delle schede audio
         selectedPlaybackDeviceIndex = My.Settings.PlaybackDeviceIndex
