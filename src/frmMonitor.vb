@@ -200,7 +200,9 @@ error_:
         ' The text is drawn into each frame before display. The Graphics object is disposed per
         ' frame so handles are not held.
         Dim g As Graphics = Graphics.FromImage(image)
-        g.DrawString("Augmented reality?", New Font("Arial", 16), Brushes.Black, New Rectangle(10, 10, 200, 50))
+        Dim f As New Font("Arial", 16)
+        g.DrawString("Augmented reality?", f, Brushes.Black, New Rectangle(10, 10, 200, 50))
+        f.Dispose()
         g.Dispose()
         Application.DoEvents()
         Exit Sub
