@@ -31,6 +31,21 @@ Public Class StartupTests
         Assert.Equal(fa, Devices.RadioState("FA"))
     End Sub
 
+    ' OFF (Button13) powers the radio off and leaves the port open: the filter keys then ask for CAT and send
+    ' nothing, and polling stops.
+    <Fact>
+    Public Sub AfterOffTheFilterKeysSendNothingAndPollingStops()
+        StartConnected()
+        Press(Form.Button13)
+        WaitFor(Function() Devices.RadioState("PS") = "0" AndAlso UI(Function() Form.Button13.Text = "OFF" AndAlso Form.LblDMP.Text = "DETECT RTX"))
+        Assert.True(UI(Function() Form.SerialPort1.IsOpen))
+        Press(Form.Button92)                                    ' 300 Hz
+        Press(Form.Button93)                                    ' 600 Hz
+        Assert.True(Seen("PLEASE OPEN CAT RADIO COM (Ref:RRF300A)") AndAlso Seen("PLEASE OPEN CAT RADIO COM (Ref:RRF600A)"))
+        Assert.Equal("0", Devices.RadioState("NA0"))
+        Assert.False(UI(Function() Form.Timer1.Enabled OrElse Form.Timer2.Enabled))
+    End Sub
+
     ' J27: what the start loads from fileini.ini, SAVE (Button50) writes back unchanged, so the next start
     ' loads it again.
     <Fact>
