@@ -1,6 +1,6 @@
 Imports NAudio.Wave
 
-''' <summary>The KEY tab's PC voice keyer (J17) on the stand-in sound devices and the stand-in radio.</summary>
+''' <summary>The KEY tab's PC voice keyer on the stand-in sound devices and the stand-in radio.</summary>
 <Collection("Program")>
 Public Class KeyerTests
     Implements IDisposable

@@ -2,8 +2,8 @@ Imports System.Drawing
 Imports System.Reflection
 Imports System.Text.RegularExpressions
 
-' The CAT monitor (J12) and the memories (J15 RTTY/PSK texts, J16 radio keyer, J18 audio presets,
-' J19 repeater channel) against the stand-in FTDX101D, CAT ON; trial allows keyer 1 and CH1 only.
+' The CAT monitor and the memories (RTTY/PSK texts, radio keyer, audio presets,
+' repeater channel) against the stand-in FTDX101D, CAT ON; trial allows keyer 1 and CH1 only.
 <Collection("Program"), Trait("Start", "Shared")>
 Public Class MemoryTests
     Private Shared Sub MouseDown(c As Control, b As MouseButtons)
@@ -133,7 +133,7 @@ Public Class MemoryTests
     End Sub
 End Class
 
-' J15 on an FT710 (ID0800): the radio has no EM command, so both memory lists are refused.
+' On an FT710 (ID0800): the radio has no EM command, so both memory lists are refused.
 <Collection("Program")>
 Public Class MemoryFt710Tests
     <Fact>

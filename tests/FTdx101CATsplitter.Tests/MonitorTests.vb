@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Reflection
 
-' J24: the radio's screen from a video-capture device (the stand-in device of stubs/AForge) in the MON tab
+' The radio's screen from a video-capture device (the stand-in device of stubs/AForge) in the MON tab
 ' and in frmMonitor, and clicks on its hot-spots sending CAT commands.
 <Collection("Program")>
 Public Class MonitorTests

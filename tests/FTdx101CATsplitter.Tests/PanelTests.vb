@@ -34,7 +34,7 @@ Public Class PanelTests
         Return Xml.Linq.XDocument.Load(UserConfig())...<setting>.Single(Function(s) s.@name = name).<value>.Value
     End Function
 
-    ' J10: TUNE keys a carrier at the tune power; a second press, and closing the window, unkey it and put the
+    ' TUNE keys a carrier at the tune power; a second press, and closing the window, unkey it and put the
     ' mode and power read from the radio back.
     <Fact>
     Public Sub TuneKeysACarrierAtTunePowerThenPutsModeAndPowerBack()
@@ -59,7 +59,7 @@ Public Class PanelTests
         WaitFor(Function() UI(Function() Form.LblModeMain.Text) = "USB" AndAlso UI(Function() Form.LblPwr.Text) = "100", 5)
     End Sub
 
-    ' J26: switching off a hot FTDX101 asks; Yes waits until TEMP has stayed under the threshold for 4 s, then PS0.
+    ' Switching off a hot FTDX101 asks; Yes waits until TEMP has stayed under the threshold for 4 s, then PS0.
     <Fact>
     Public Sub HotRadioPowersOffAfterFourSecondsUnderTheThreshold()
         StartOn("[AutoStart]" & vbCrLf & "AutoStart=False" & vbCrLf & "[HTemperature]" & vbCrLf & "HTemperature=30" & vbCrLf)
@@ -81,7 +81,7 @@ Public Class PanelTests
         WaitFor(Function() Devices.RadioState("PS") = "0" AndAlso UI(Function() Form.Button13.Text = "OFF" AndAlso Form.LblDMP.Text = "DETECT RTX"), 10)
     End Sub
 
-    ' J28: the start takes the zoom and its mode from user.config; View x1 and the ZOOM menu save theirs there.
+    ' The start takes the zoom and its mode from user.config; View x1 and the ZOOM menu save theirs there.
     <Fact>
     Public Sub ZoomIsRestoredAtStartAndViewX1AndZoomModeSaveIt()
         Dim settings = From s In {"FormScaleX|0.8", "FormScaleY|0.7", "ZoomMode|False"} Let v = s.Split("|"c)

@@ -46,7 +46,7 @@ Public Class StartupTests
         Assert.False(UI(Function() Form.Timer1.Enabled OrElse Form.Timer2.Enabled))
     End Sub
 
-    ' J27: what the start loads from fileini.ini, SAVE (Button50) writes back unchanged, so the next start
+    ' What the start loads from fileini.ini, SAVE (Button50) writes back unchanged, so the next start
     ' loads it again.
     <Fact>
     Public Sub SaveWritesBackWhatTheStartLoaded()

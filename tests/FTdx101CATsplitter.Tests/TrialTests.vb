@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-''' <summary>The licence check (JOBS §3, J31): no hardware ID can be read here, so every start is in trial.</summary>
+''' <summary>The licence check: no hardware ID can be read here, so every start is in trial.</summary>
 <Collection("Program")>
 Public Class TrialTests
     Private ReadOnly Ccct As String = Path.Combine(CfgDir, "ccct.ap")

@@ -62,7 +62,7 @@ Public Class WebTests
             StartConnected("[COM1-YAESU]" & vbCrLf & "COM1=" & Devices.CatPort & vbCrLf & "BAUD1=38400" & vbCrLf)
             WaitFor(Function() UI(Function() Form.LblQrgA.Text).Contains("14.074"), 10)
             ' ANT tab settings: the switch's address, MAIN's frequency, antenna 3 on 20 m. In trial LOAD
-            ' (BtAntLoad) answers "TRIAL" and never sets WifiON; the issue lets the test set it.
+            ' (BtAntLoad) answers "TRIAL" and never sets WifiON, so the test sets it.
             UI(Sub()
                    Form.TextBox14.Text = "127.0.0.1"
                    Form.TextBox15.Text = port.ToString()
