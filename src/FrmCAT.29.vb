@@ -286,9 +286,8 @@ Partial Public Class FrmCAT
 
     Private Sub TxtTunePower_Format()
         Dim minVal As Integer = 5
-        ' The upper limit reuses the TxLeadMs and CatGapMs values: 200 on FTDX101MP, 100
-        ' otherwise. Changing those timing constants also changes this limit.
-        Dim maxVal As Integer = If(IDrtx = "FTDX101MP", TxLeadMs, CatGapMs)
+        ' The upper limit is 200 W on FTDX101MP and 100 W otherwise.
+        Dim maxVal As Integer = If(IDrtx = "FTDX101MP", 200, 100)
         Dim val As Integer
 
         ' Result is padded to three digits, e.g. "7" → "007", "250" on FTDX101MP → "200", "2" →

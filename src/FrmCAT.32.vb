@@ -66,11 +66,11 @@ Partial Public Class FrmCAT
                 Dim response As HttpResponseMessage = Await client.GetAsync(url)
 
                 If response.IsSuccessStatusCode Then
-                    ' Cyclic counter shown as two digits: "00" up to CatGapMs-1, then back to
-                    ' "00". For example, with CatGapMs = 10, "05" becomes "06" and "09" becomes
+                    ' Cyclic counter shown as two digits: "00" up to "99", then back to
+                    ' "00". For example, "05" becomes "06" and "99" becomes
                     ' "00". A non-numeric label text throws, and the Catch reports it as an HTTP
                     ' error.
-                    Label282.Text = If(Integer.Parse(Label282.Text) + 1 = CatGapMs, "00", String.Format("{0:00}", (Integer.Parse(Label282.Text) + 1) Mod CatGapMs))
+                    Label282.Text = If(Integer.Parse(Label282.Text) + 1 = 100, "00", String.Format("{0:00}", (Integer.Parse(Label282.Text) + 1) Mod 100))
                     ' Gives the switch half a second before its antenna is read back.
                     Await Task.Delay(500)
                     VerificaWiFiOra()

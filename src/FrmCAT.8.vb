@@ -397,9 +397,9 @@ Partial Public Class FrmCAT
 
         End Select
 
-        ' Steps the two-digit counter and wraps it at CatGapMs, for example "41" becomes "42" and
+        ' Steps the two-digit counter and wraps it at 100, for example "41" becomes "42" and
         ' "99" becomes "00".
-        Label248.Text = If(Integer.Parse(Label248.Text) + 1 = CatGapMs, "00", String.Format("{0:00}", (Integer.Parse(Label248.Text) + 1) Mod CatGapMs))
+        Label248.Text = If(Integer.Parse(Label248.Text) + 1 = 100, "00", String.Format("{0:00}", (Integer.Parse(Label248.Text) + 1) Mod 100))
         ' Lets the form process pending events between the bulk writes and the equaliser reads.
         System.Windows.Forms.Application.DoEvents()
 

@@ -35,7 +35,7 @@ Partial Public Class FrmCAT
     ' Lock per accesso sicuro al buffer da thread concorrenti
     Private ReadOnly recLock As New Object
     ' Timer WinForms per lo streaming registrazione/playback
-    Private WithEvents recTimer As New Timer With {.Interval = TxLeadMs}
+    Private WithEvents recTimer As New Timer With {.Interval = 200}
     ' Stopwatch per la registrazione
     Private ReadOnly recStopwatch As New Stopwatch
     ' Flag di stato
@@ -49,7 +49,7 @@ Partial Public Class FrmCAT
 
     ' --- componenti countdown TX ---
     Private WithEvents txTimer As New Timer
-    Private WithEvents txCountTimer As New Timer With {.Interval = TxLeadMs}
+    Private WithEvents txCountTimer As New Timer With {.Interval = 200}
     Private ReadOnly txStopwatch As New Stopwatch      ' misura quanto è trascorso
     Private txTotalSecs As Double = 0.0
     Private isPlayingTx As Boolean = False              ' stato “in riproduzione” 

@@ -114,19 +114,18 @@ Partial Public Class FrmCAT
 
         ApplicaZoom(CSng(formX), CSng(formY), True)
 
-        ' The same CatGapMs value is used here as the x and y screen offset.
         If Me.WindowState = FormWindowState.Minimized Then
             MsgBox("Software window closed as minimized..." & vbCrLf & vbCrLf & "Restart location...")  ' send a message to the user
-            Me.Location = New Point(CatGapMs, CatGapMs)
+            Me.Location = New Point(100, 100)
             Me.WindowState = FormWindowState.Normal  'restore back to a WindowState
         End If
 
         ' Windows reports -32000,-32000 as the position of a minimized top-level window. A
         ' location saved in that state would place the form off screen, so it is moved back to
-        ' CatGapMs,CatGapMs.
+        ' 100,100.
         If Me.Location.X = -32000 And Me.Location.Y = -32000 Then
             MsgBox("Soft Cat&Splitter was closed as minimized..." & vbCrLf & vbCrLf & "Restart location...", MsgBoxStyle.Information)  ' send a message to the user
-            Me.Location = New Point(CatGapMs, CatGapMs)
+            Me.Location = New Point(100, 100)
             Me.WindowState = FormWindowState.Normal  'restore back to a WindowState
         End If
 
@@ -177,8 +176,7 @@ Partial Public Class FrmCAT
         ' Times are in milliseconds: a tip stays up 10 s and a new tip reappears after 0.5 s.
         ' ShowAlways shows tips even when the form is not the active window.
         toolTip1.AutoPopDelay = 10000
-        ' The initial tip delay also comes from CatGapMs.
-        toolTip1.InitialDelay = CatGapMs
+        toolTip1.InitialDelay = 100
         toolTip1.ReshowDelay = 500
         toolTip1.ShowAlways = True
 
