@@ -37,7 +37,6 @@ Partial Public Class FrmCAT
             ' Value/2 gives half-unit steps, and the Double result is turned into text with a "."
             ' whatever the system's culture: a bar value of 25 gives "12.5" and -7 gives "-3.5".
             PercentualeRit = (HScrollBar48.Value / 2).ToString(System.Globalization.CultureInfo.InvariantCulture)
-            PercentualeRit = PercentualeRit.ToString
 
             ' This checks the second-to-last character for the decimal point, so whole values get
             ' ".0" added, e.g. "-3" becomes "-3.0".
@@ -563,7 +562,7 @@ Partial Public Class FrmCAT
         ' InputBox returns an empty string on Cancel as well, so cancelling stores the placeholder
         ' and replaces an earlier title.
         If Trim(ChioseTitle) = "" Then ChioseTitle = "CLICK FOR MACRO TITLE"
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE1", Trim(Trim(ChioseTitle)), False)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE1", Trim(ChioseTitle), False)
         Label252.Text = Trim(ChioseTitle)
     End Sub
 
@@ -578,7 +577,7 @@ Partial Public Class FrmCAT
         If Trim(TitoloMacro2) = "" Then TitoloMacro2 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO2 title:", "TITLE MACRO2", TitoloMacro2)
         If Trim(ChioseTitle) = "" Then ChioseTitle = "CLICK FOR MACRO TITLE"
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE2", Trim(Trim(ChioseTitle)), False)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE2", Trim(ChioseTitle), False)
         Label253.Text = Trim(ChioseTitle)
     End Sub
 
@@ -590,7 +589,7 @@ Partial Public Class FrmCAT
         If Trim(TitoloMacro3) = "" Then TitoloMacro3 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO3 title:", "TITLE MACRO3", TitoloMacro3)
         If Trim(ChioseTitle) = "" Then ChioseTitle = "CLICK FOR MACRO TITLE"
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE3", Trim(Trim(ChioseTitle)), False)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE3", Trim(ChioseTitle), False)
         Label254.Text = Trim(ChioseTitle)
     End Sub
 
@@ -602,7 +601,7 @@ Partial Public Class FrmCAT
         If Trim(TitoloMacro4) = "" Then TitoloMacro4 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO4 title:", "TITLE MACRO4", TitoloMacro4)
         If Trim(ChioseTitle) = "" Then ChioseTitle = "CLICK FOR MACRO TITLE"
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE4", Trim(Trim(ChioseTitle)), False)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE4", Trim(ChioseTitle), False)
         Label255.Text = Trim(ChioseTitle)
     End Sub
 
@@ -614,7 +613,7 @@ Partial Public Class FrmCAT
         If Trim(TitoloMacro5) = "" Then TitoloMacro5 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO5 title:", "TITLE MACRO5", TitoloMacro5)
         If Trim(ChioseTitle) = "" Then ChioseTitle = "CLICK FOR MACRO TITLE"
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE5", Trim(Trim(ChioseTitle)), False)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE5", Trim(ChioseTitle), False)
         Label256.Text = Trim(ChioseTitle)
     End Sub
 
@@ -626,7 +625,7 @@ Partial Public Class FrmCAT
         If Trim(TitoloMacro6) = "" Then TitoloMacro6 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO6 title:", "TITLE MACRO6", TitoloMacro6)
         If Trim(ChioseTitle) = "" Then ChioseTitle = "CLICK FOR MACRO TITLE"
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE6", Trim(Trim(ChioseTitle)), False)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE6", Trim(ChioseTitle), False)
         Label257.Text = Trim(ChioseTitle)
     End Sub
 

@@ -30,7 +30,7 @@ Partial Public Class FrmCAT
         If Trim(risposta) = "" Then
             risposta = "CLICK FOR MACRO TITLE"
         End If
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE7", Trim(CType(Trim(risposta), String)), 0)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE7", Trim(risposta), 0)
         Label258.Text = Trim(risposta)
 
 
@@ -50,7 +50,7 @@ Partial Public Class FrmCAT
         If Trim(risposta) = "" Then
             risposta = "CLICK FOR MACRO TITLE"
         End If
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE8", Trim(CType(Trim(risposta), String)), 0)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE8", Trim(risposta), 0)
         Label259.Text = Trim(risposta)
 
     End Sub
@@ -68,7 +68,7 @@ Partial Public Class FrmCAT
         If Trim(risposta) = "" Then
             risposta = "CLICK FOR MACRO TITLE"
         End If
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE9", Trim(CType(Trim(risposta), String)), 0)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE9", Trim(risposta), 0)
         Label260.Text = Trim(risposta)
 
     End Sub
@@ -86,7 +86,7 @@ Partial Public Class FrmCAT
         If Trim(risposta) = "" Then
             risposta = "CLICK FOR MACRO TITLE"
         End If
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE10", Trim(CType(Trim(risposta), String)), 0)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE10", Trim(risposta), 0)
         Label261.Text = Trim(risposta)
 
     End Sub
@@ -105,7 +105,7 @@ Partial Public Class FrmCAT
         If Trim(risposta) = "" Then
             risposta = "CLICK FOR MACRO TITLE"
         End If
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE11", Trim(CType(Trim(risposta), String)), 0)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE11", Trim(risposta), 0)
         Label262.Text = Trim(risposta)
     End Sub
     Private Sub Label263_Click(sender As Object, e As EventArgs) Handles Label263.Click
@@ -122,7 +122,7 @@ Partial Public Class FrmCAT
         If Trim(risposta) = "" Then
             risposta = "CLICK FOR MACRO TITLE"
         End If
-        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE12", Trim(CType(Trim(risposta), String)), 0)
+        IniWrite(AppPath2 & "\Macro.ini", "MACRO", "TITLE12", Trim(risposta), 0)
         Label263.Text = Trim(risposta)
 
     End Sub
