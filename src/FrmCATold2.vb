@@ -569,7 +569,7 @@ Partial Public Class FrmCAT
                             ' through to the immediate power-off.
                             If ChkAutostart.Checked Then           'Disable high temperature monitoring and therefore IF AUTO-START=0 it is unreachable
                                 Temperatura = 1                                                    'Per far partire il messaggio
-                                Dim pippo As DialogResult = MessageBox.Show("CHECK HIGH TRANSCEIVER TEMPERATURE... [" & LblTEMP.Text & "]" _
+                                Dim SceltaSpegnimento As DialogResult = MessageBox.Show("CHECK HIGH TRANSCEIVER TEMPERATURE... [" & LblTEMP.Text & "]" _
                                     & vbNewLine + vbNewLine + "WAIT UNTIL TEMPERATURE DROPS BELOW <" & TextBox16.Text & "°C FOR 4 SECONDS BEFORE POWERING OFF:" _
                                     & vbNewLine + vbNewLine + "[YES] WAIT for a lower temperature to AUTO POWER OFF" _
                                     & vbNewLine + "[NO] POWER OFF immediately" _
@@ -578,7 +578,7 @@ Partial Public Class FrmCAT
                                 ' Yes arms the 4-second temperature check on Timer8 and returns
                                 ' without powering off. No falls through to power-off, and Cancel
                                 ' returns with the radio left on.
-                                If pippo = DialogResult.Yes Then                                   'Controlla se l'opertaore ha scelto di aspettare
+                                If SceltaSpegnimento = DialogResult.Yes Then                                   'Controlla se l'opertaore ha scelto di aspettare
                                     Label286.BackColor = Color.FromArgb(255, 100, 100)
                                     Temperatura = 3                                                 'Imposta la variabile che blocca ciassuna pressione sul tasto ON/OFF
                                     TempCounter = 0                                                 'Azzera il counter dei 4 secondi
@@ -590,12 +590,12 @@ Partial Public Class FrmCAT
                                     Label286.Visible = True
                                     Exit Sub
                                 Else
-                                    If pippo = DialogResult.No Then                                 'Se opera scegli spegnimento immediato
+                                    If SceltaSpegnimento = DialogResult.No Then                                 'Se opera scegli spegnimento immediato
                                         Timer8.Stop()
                                         Temperatura = 0
                                         TempCounter = 0
                                     Else
-                                        If pippo = DialogResult.Cancel Then                         'Se scegli CANCEL esce continuando senza spegnimento automatico
+                                        If SceltaSpegnimento = DialogResult.Cancel Then                         'Se scegli CANCEL esce continuando senza spegnimento automatico
                                             Label286.Visible = False
                                             Timer8.Stop()
                                             Temperatura = 0
