@@ -468,84 +468,72 @@ Partial Public Class FrmCAT
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox4_TextChanged(sender As Object, e As EventArgs) Handles TextBox4.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles TextBox5.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox6_TextChanged(sender As Object, e As EventArgs) Handles TextBox6.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox8_TextChanged(sender As Object, e As EventArgs) Handles TextBox8.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox9_TextChanged(sender As Object, e As EventArgs) Handles TextBox9.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox10_TextChanged(sender As Object, e As EventArgs) Handles TextBox10.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox11_TextChanged(sender As Object, e As EventArgs) Handles TextBox11.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox12_TextChanged(sender As Object, e As EventArgs) Handles TextBox12.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
     Private Sub TextBox13_TextChanged(sender As Object, e As EventArgs) Handles TextBox13.TextChanged
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Call CambioMacro()
     End Sub
 
@@ -554,7 +542,6 @@ Partial Public Class FrmCAT
     Private Sub Label252_Click(sender As Object, e As EventArgs) Handles Label252.Click
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         ' An empty or blank stored title shows the placeholder as the InputBox default.
         Dim TitoloMacro1 As String = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE1", "", False)
         If Trim(TitoloMacro1) = "" Then TitoloMacro1 = "CLICK FOR MACRO TITLE"
@@ -572,7 +559,6 @@ Partial Public Class FrmCAT
     Private Sub Label253_Click(sender As Object, e As EventArgs) Handles Label253.Click
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim TitoloMacro2 As String = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE2", "", False)
         If Trim(TitoloMacro2) = "" Then TitoloMacro2 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO2 title:", "TITLE MACRO2", TitoloMacro2)
@@ -584,7 +570,6 @@ Partial Public Class FrmCAT
     Private Sub Label254_Click(sender As Object, e As EventArgs) Handles Label254.Click
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim TitoloMacro3 As String = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE3", "", False)
         If Trim(TitoloMacro3) = "" Then TitoloMacro3 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO3 title:", "TITLE MACRO3", TitoloMacro3)
@@ -596,7 +581,6 @@ Partial Public Class FrmCAT
     Private Sub Label255_Click(sender As Object, e As EventArgs) Handles Label255.Click
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim TitoloMacro4 As String = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE4", "", False)
         If Trim(TitoloMacro4) = "" Then TitoloMacro4 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO4 title:", "TITLE MACRO4", TitoloMacro4)
@@ -608,7 +592,6 @@ Partial Public Class FrmCAT
     Private Sub Label256_Click(sender As Object, e As EventArgs) Handles Label256.Click
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim TitoloMacro5 As String = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE5", "", False)
         If Trim(TitoloMacro5) = "" Then TitoloMacro5 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO5 title:", "TITLE MACRO5", TitoloMacro5)
@@ -620,7 +603,6 @@ Partial Public Class FrmCAT
     Private Sub Label257_Click(sender As Object, e As EventArgs) Handles Label257.Click
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim TitoloMacro6 As String = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE6", "", False)
         If Trim(TitoloMacro6) = "" Then TitoloMacro6 = "CLICK FOR MACRO TITLE"
         Dim ChioseTitle As String = InputBox("Please enter MACRO6 title:", "TITLE MACRO6", TitoloMacro6)

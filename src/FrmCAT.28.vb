@@ -20,7 +20,6 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE7", "", 0)
         If Trim(Stato) = "" Then
@@ -40,7 +39,6 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE8", "", 0)
         If Trim(Stato) = "" Then
@@ -58,7 +56,6 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE9", "", 0)
         If Trim(Stato) = "" Then
@@ -76,7 +73,6 @@ Partial Public Class FrmCAT
 
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE10", "", 0)
         If Trim(Stato) = "" Then
@@ -93,7 +89,6 @@ Partial Public Class FrmCAT
     Private Sub Label262_Click(sender As Object, e As EventArgs) Handles Label262.Click
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE11", "", 0)
         ' TextBox2 shows the raw stored title before the placeholder substitution.
@@ -111,7 +106,6 @@ Partial Public Class FrmCAT
     Private Sub Label263_Click(sender As Object, e As EventArgs) Handles Label263.Click
         On Error Resume Next
         FrmMacro.Close()
-        Button189.ForeColor = Color.Black
         Dim Stato As String
         Stato = IniRead(AppPath2 & "\Macro.ini", "MACRO", "TITLE12", "", 0)
         TextBox2.Text = Stato
