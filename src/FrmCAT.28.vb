@@ -458,6 +458,7 @@ Partial Public Class FrmCAT
             AntennaWifiAttesa = 0
             LblDetectAntWifi.Text = "WIFI ANT OFF ?"
             Label283.Text = "WIFI ANTENNA: OFF ?"
+            NumeroAntennaWifiUguale = CInt(comboBoxText) + 1
         End If
 
         toolTip1.SetToolTip(LblDetectAntWifi, "LINK url WiFi: " & url)

@@ -73,6 +73,16 @@ Public Class WebTests
                End Sub)
             WaitFor(Function() UI(Function() Form.Label283.Text) = "WIFI ANTENNA: 3", 10)
             Assert.Equal("WIFI ANT: 3", UI(Function() Form.LblDetectAntWifi.Text))
+            ' To 40 m, whose antenna is OFF, and back: the tune itself switches 20 m's antenna 3 on again,
+            ' with the switch's read-back (and its retry) paused.
+            CallPrivate("SafeWrite", "FA007074000;")
+            WaitFor(Function() UI(Function() Form.Label283.Text) = "WIFI ANTENNA: OFF", 10)
+            Dim check = CType(Field("_TimerWifiCheck"), Windows.Forms.Timer)
+            UI(Sub() check.Stop())
+            CallPrivate("SafeWrite", "FA014074000;")
+            WaitFor(Function() UI(Function() Form.Label283.Text) = "WIFI ANTENNA: 3 ?", 10)
+            WaitFor(Function() New WebClient().DownloadString("http://127.0.0.1:" & port & "/xml").Contains(">3<"), 5)
+            UI(Sub() check.Start())
 
             StopWeb()
             WaitFor(Function() UI(Function() Form.Label283.Text) = "WIFI ANTENNA: ?? (no reply)", 10)
