@@ -48,10 +48,9 @@ Partial Public Class FrmCAT
 
         Else
             Dim i As Integer
+            ' ClickMonitor is cleared once per click, so a handler's value stays after the later areas.
+            ClickMonitor = 0
             For i = 0 To pBoxInfo.Count - 1
-                ' ClickMonitor is cleared for every area, including those after a match, so it
-                ' keeps a handler's value only if that area is last in pBoxInfo.
-                ClickMonitor = 0
                 ' MousePosition is in screen coordinates, so it is converted to VideoSourcePlayer1
                 ' client coordinates and the Area rectangles must use those too. There is no Exit
                 ' For, so every area that contains the point runs its command.
